@@ -20,7 +20,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MonthCalendar3_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs)
+    Private Sub MonthCalendar3_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar3.DateSelected
         MonthCalendar3.Visible = False
         ' datecombo2 keeps a single item, so the previous date is removed before the picked one is
         ' added at index 0.
@@ -39,7 +39,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Opening the drop-down shows the calendar instead of a list.
     ''' </summary>
-    Private Sub datecombo2_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub datecombo2_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles datecombo2.DropDown
         MonthCalendar3.Visible = True
         MonthCalendar3.Focus()
         MonthCalendar3.BringToFront()
@@ -51,13 +51,13 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub buttonFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub buttonFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFind.Click
         Dim dlgFind As New frmFindMember()
 
         dlgFind.ShowDialog()
     End Sub
 
-    Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
         Dim n As Long
 
         n = DataGrid1.CurrentCell.RowNumber
@@ -96,7 +96,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub btnUpdateOtherContributions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdateOtherContributions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateOtherContributions.Click, Button6.Click
 
         Dim addnewMemblistItem As Integer
 

@@ -8,6 +8,27 @@ Partial Public Class Form1
     Private TemporaryListbox As ListBox
 
 #Region " Windows Form Designer generated code "
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'The hidden lists: member numbers beside membersList, ContribIDs beside DataGrid2.
+        conlist1 = New ListBox
+        TemporaryListbox = New ListBox
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
     ''' <summary>
     ''' Shared fields belong to the class, not to a form instance. Every Form1 and any other class
     ''' reading Form1.userString see one value, and the value stays set after a form is closed and
@@ -298,4 +319,437 @@ Partial Public Class Form1
     ''' or disposed.
     ''' </summary>
     Private m_PrintBitmap As Image
+    Private Const contributorColumns As String = "Mr, FirstName, MiddleI, LastName, Family, Address, City, State, Zip, Phone, Email, Comments, SSNumber, Spouse, Birthday, SpouseBirthday, Picture"
+    Private picturePath As String
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        CheckPrivileges()
+        Global.church.address.X = Application.StartupPath
+        currentDirectory = Application.StartupPath
+        Environment.CurrentDirectory = Application.StartupPath
+        Dim connectionStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & currentDirectory & "\talvetra.mdb"
+        m_dbConn = New DBConnection(dbType.OLEClient, connectionStr)
+        AddHandler m_dbConn.errorRaise, AddressOf showError
+        DBConn.ConnectionString = connectionStr
+        If DBConn.State <> ConnectionState.Open Then DBConn.Open()
+        fixDatatypes()
+
+        MonthCalendar1.Visible = False
+        MonthCalendar2.Visible = False
+        MonthCalendar3.Visible = False
+        Dim i As Integer
+        For i = 1950 To 2099
+            yearCombo.Items.Add(Trim(Str(i)))
+            yearEndCombo.Items.Add(Trim(Str(i)))
+        Next i
+        fillCombo()
+        fillContributionTypeCombo()
+        yearCombo.SelectedItem = Today.Year.ToString
+        yearEndCombo.SelectedItem = Today.Year.ToString
+        If conList.Items.Count > 0 Then
+            conList.SelectedIndex = 0
+            membersList.SelectedIndex = 0
+        End If
+        tab3atLoad()
+        showCheckbook()
+
+        showRegistration()
+        If Not registered And m_dbConn.SelectCommand("Select [first] from ger where number = 1").Tables(0).Rows(0)(0).ToString = "100" Then
+            closerit = True
+            Dim reg As New Registeration
+            reg.ShowDialog()
+            showRegistration()
+            If Not registered Then Me.Close()
+        End If
+    End Sub
+
+    Private Sub showError(ByVal ErrString As String)
+        MsgBox(ErrString, MsgBoxStyle.Exclamation, "Error")
+    End Sub
+
+    ''' <summary>
+    ''' A copy is registered once ger holds a key, as Registeration reads it.
+    ''' </summary>
+    Private Sub showRegistration()
+        registered = m_dbConn.getMax("Select Count (dorwssap) from ger where number = 1") = 1
+        RegLabel.Visible = Not registered
+        regButton.Visible = Not registered
+    End Sub
+
+    Private Function parameters(ByVal ParamArray values() As Object) As OleDbParameter()
+        Dim result(values.Length - 1) As OleDbParameter
+        Dim i As Integer
+        For i = 0 To values.Length - 1
+            result(i) = New OleDbParameter("@p" & i, values(i))
+        Next
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Fills conList and membersList with every contributor as "LastName, FirstName", and conlist1
+    ''' with their member numbers in the same order.
+    ''' </summary>
+    Public Sub fillCombo()
+        Dim row As DataRow
+        Dim name As String
+        conList.Items.Clear()
+        membersList.Items.Clear()
+        conlist1.Items.Clear()
+        For Each row In m_dbConn.SelectCommand("Select MemberNumber, LastName, FirstName from Contributors Order By LastName, FirstName, MemberNumber").Tables(0).Rows
+            name = row("LastName").ToString & ", " & row("FirstName").ToString
+            conList.Items.Add(name)
+            membersList.Items.Add(name)
+            conlist1.Items.Add(row("MemberNumber").ToString)
+        Next
+    End Sub
+
+    Public Sub fillContributionTypeCombo()
+        Dim row As DataRow
+        otherCombo.Items.Clear()
+        For Each row In m_dbConn.SelectCommand("Select ContributionType from Lists where ContributionType Is Not NULL").Tables(0).Rows
+            otherCombo.Items.Add(row(0).ToString)
+        Next
+    End Sub
+
+    Public Function getUser() As String
+        Return userString
+    End Function
+
+    Public Function getName() As String
+        Return nameString
+    End Function
+
+    Public Function getYear() As String
+        Return yearString
+    End Function
+
+    Public Function yearEnd() As String
+        If endYearRecord Is Nothing Then Return ""
+        Return endYearRecord.Text
+    End Function
+
+    '*** Contributor Info tab ***
+
+    Private Function contributorFields() As Control()
+        Return New Control() {mrtxtbox, firstNameTxtBox, midItxtbox, lastNameTxtBox, familyTxtBox, addressTxtBox, cityTxtBox, stateTxtBox, zipTxtBox, phoneTxtBox, emailTxtBox, commentsTxtBox, ssNumberTxtBox, spouseNameTextBox, dateCombo, datecombo2}
+    End Function
+
+    Private Sub showPicture(ByVal path As String)
+        picturePath = path
+        If path <> "" AndAlso IO.File.Exists(path) Then
+            Viewer1.Image = Image.FromFile(path)
+        Else
+            Viewer1.Image = Nothing
+        End If
+    End Sub
+
+    Private Sub clearContributor()
+        Dim field As Control
+        For Each field In contributorFields()
+            If TypeOf field Is ComboBox Then CType(field, ComboBox).Items.Clear()
+            field.Text = ""
+        Next
+        memberNoTxtBox.Text = ""
+        showPicture("")
+    End Sub
+
+    ''' <summary>
+    ''' Shows the contributor chosen in conList; the member numbers in conlist1 stand in the same order.
+    ''' </summary>
+    Private Sub showContributor()
+        Dim i As Integer
+        Dim fields() As Control = contributorFields()
+        Dim rows As DataRowCollection
+        clearContributor()
+        If conList.SelectedIndex < 0 Then Exit Sub
+        rows = m_dbConn.SelectCommand("Select MemberNumber, " & contributorColumns & " from Contributors where MemberNumber = ?", Nothing, parameters(CInt(conlist1.Items(conList.SelectedIndex)))).Tables(0).Rows
+        If rows.Count = 0 Then Exit Sub
+        memberNoTxtBox.Text = rows(0)("MemberNumber").ToString
+        memberNumberShared = CInt(memberNoTxtBox.Text)
+        For i = 0 To fields.Length - 1
+            fields(i).Text = rows(0)(i + 1).ToString
+        Next
+        showPicture(rows(0)("Picture").ToString)
+    End Sub
+
+    ''' <summary>
+    ''' The shown fields in the order of contributorColumns, then the member number; an empty field
+    ''' is stored as Null.
+    ''' </summary>
+    Private Function contributorParameters() As OleDbParameter()
+        Dim values As New ArrayList
+        Dim field As Control
+        For Each field In contributorFields()
+            values.Add(IIf(field.Text = "", DBNull.Value, field.Text))
+        Next
+        values.Add(IIf(picturePath = "", DBNull.Value, picturePath))
+        values.Add(CInt(memberNoTxtBox.Text))
+        Return parameters(values.ToArray())
+    End Function
+
+    Private Function lastNameGiven() As Boolean
+        If Trim(lastNameTxtBox.Text) = "" Then
+            MsgBox("Please enter a Last Name", MsgBoxStyle.Exclamation, "Warning")
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub selectMember(ByVal memberNumber As String)
+        fillCombo()
+        conList.SelectedIndex = conlist1.Items.IndexOf(memberNumber)
+    End Sub
+
+    Private Sub buttonNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonNew.Click
+        conList.SelectedIndex = -1
+        clearContributor()
+        mrtxtbox.Focus()
+    End Sub
+
+    Private Sub buttonAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAdd.Click
+        If Not lastNameGiven() Then Exit Sub
+        memberNoTxtBox.Text = (m_dbConn.getMax("Select Max(MemberNumber) from Contributors") + 1).ToString
+        m_dbConn.updateCommand("insert into Contributors (" & contributorColumns & ", MemberNumber) values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", "", Nothing, contributorParameters())
+        selectMember(memberNoTxtBox.Text)
+        tab3atLoad()
+    End Sub
+
+    Private Sub buttonUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonUpdate.Click
+        If memberNoTxtBox.Text = "" Or Not lastNameGiven() Then Exit Sub
+        saveContributor()
+    End Sub
+
+    Private Sub saveContributor()
+        m_dbConn.updateCommand("update Contributors set " & Replace(contributorColumns, ",", " = ?,") & " = ? where MemberNumber = ?", "", Nothing, contributorParameters())
+        selectMember(memberNoTxtBox.Text)
+    End Sub
+
+    Private Sub buttonDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonDelete.Click
+        If memberNoTxtBox.Text = "" Then Exit Sub
+        If MsgBox("Delete " & firstNameTxtBox.Text & " " & lastNameTxtBox.Text & "?", MsgBoxStyle.YesNo, "Delete Contributor") = MsgBoxResult.No Then Exit Sub
+        m_dbConn.deleteStatment("delete from Contributors where MemberNumber = ?", Nothing, parameters(CInt(memberNoTxtBox.Text)))
+        fillCombo()
+        If conList.Items.Count > 0 Then conList.SelectedIndex = 0 Else clearContributor()
+        tab3atLoad()
+    End Sub
+
+    Private Sub buttonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonCancel.Click
+        showContributor()
+    End Sub
+
+    Private Sub buttonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonExit.Click, Button17.Click, MenuItem4.Click
+        Me.Close()
+    End Sub
+
+    Private Sub conList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles conList.SelectedIndexChanged
+        showContributor()
+    End Sub
+
+    ''' <summary>
+    ''' The four navigation buttons of a tab move through its list and stop at either end.
+    ''' </summary>
+    Private Sub navigate(ByVal list As ComboBox, ByVal button As Object, ByVal first As Button, ByVal previous As Button, ByVal nextButton As Button)
+        If list.Items.Count = 0 Then Exit Sub
+        If button Is first Then
+            list.SelectedIndex = 0
+        ElseIf button Is previous Then
+            If list.SelectedIndex > 0 Then list.SelectedIndex = list.SelectedIndex - 1
+        ElseIf button Is nextButton Then
+            If list.SelectedIndex < list.Items.Count - 1 Then list.SelectedIndex = list.SelectedIndex + 1
+        Else
+            list.SelectedIndex = list.Items.Count - 1
+        End If
+    End Sub
+
+    Private Sub contributorNavigate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click
+        navigate(conList, sender, Button3, Button4, Button2)
+    End Sub
+
+    Private Sub birthdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles birthdateButton.Click
+        MonthCalendar1.Visible = True
+        MonthCalendar1.BringToFront()
+        MonthCalendar1.MaxSelectionCount = 1
+    End Sub
+
+    Private Sub MonthCalendar1_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected
+        MonthCalendar1.Visible = False
+        dateCombo.Items.Clear()
+        dateCombo.Items.Add(MonthCalendar1.SelectionStart.Date.ToShortDateString)
+        dateCombo.SelectedIndex = 0
+    End Sub
+
+    Private Sub btnSpousesbirthday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpousesbirthday.Click
+        datecombo2_DropDown(sender, e)
+    End Sub
+
+    Private Sub MenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem16.Click
+        If memberNoTxtBox.Text = "" Then Exit Sub
+        dateCombo.Items.Clear()
+        dateCombo.Text = ""
+        saveContributor()
+    End Sub
+
+    Private Sub buttonPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPic.Click
+        OpenFileDialog1.Filter = "Images|*.bmp;*.gif;*.jpg;*.jpeg;*.png|All files|*.*"
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then showPicture(OpenFileDialog1.FileName)
+    End Sub
+
+    Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
+        showPicture("")
+        If memberNoTxtBox.Text <> "" Then saveContributor()
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        If Trim(emailTxtBox.Text) = "" Then
+            MsgBox("This contributor has no email address", MsgBoxStyle.Information, "Send Email")
+        Else
+            System.Diagnostics.Process.Start("mailto:" & Trim(emailTxtBox.Text))
+        End If
+    End Sub
+
+    '*** Contributions tab ***
+
+    Private Sub membersList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles membersList.SelectedIndexChanged, yearCombo.SelectedIndexChanged
+        conlist1.SelectedIndex = membersList.SelectedIndex
+        If membersList.SelectedIndex < 0 Then
+            userString = ""
+        Else
+            userString = conlist1.SelectedItem.ToString
+        End If
+        nameString = membersList.Text
+        yearString = yearCombo.Text
+        filldatagrid1()
+        filldatagrid2()
+        fillquarterreport()
+    End Sub
+
+    Private Sub membersNavigate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click, Button8.Click, Button9.Click, Button10.Click
+        navigate(membersList, sender, Button8, Button7, Button9)
+    End Sub
+
+    Private Function contributions(ByVal sql As String) As DataTable
+        Return m_dbConn.SelectCommand(sql, Nothing, parameters(Val(userString), yearString)).Tables(0)
+    End Function
+
+    Public Sub filldatagrid1()
+        DataGrid1.DataSource = contributions("Select ContributionDate, SundayID, CheckNumOther, Amount from Contributions where MemberNumber = ? And [Year] = ? And ContributionType = 'weekly' Order By ContributionDate")
+    End Sub
+
+    ''' <summary>
+    ''' TemporaryListbox gets the ContribID of each row, with none selected, so the next save of an
+    ''' other contribution is a new one until a row is clicked.
+    ''' </summary>
+    Public Sub filldatagrid2()
+        Dim table As DataTable = contributions("Select ContributionDate, ContributionType, CheckNumOther, Amount, ContribID from Contributions where MemberNumber = ? And [Year] = ? And ContributionType <> 'weekly' Order By ContributionDate")
+        Dim row As DataRow
+        DataGrid2.DataSource = table
+        TemporaryListbox.Items.Clear()
+        For Each row In table.Rows
+            TemporaryListbox.Items.Add(row("ContribID").ToString)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Weekly totals by the quarter of the Sunday chosen (fifteen Sundays a quarter in sundayCombo),
+    ''' the other contributions, and all of them, for the member and year.
+    ''' </summary>
+    Public Sub fillquarterreport()
+        Dim quarters(3) As Double
+        Dim other As Double
+        Dim row As DataRow
+        For Each row In contributions("Select SundayID, Amount, ContributionType from Contributions where MemberNumber = ? And [Year] = ?").Rows
+            If row("ContributionType").ToString = "weekly" Then
+                quarters(sundayCombo.Items.IndexOf(row("SundayID").ToString) \ 15) += Val(row("Amount").ToString)
+            Else
+                other += Val(row("Amount").ToString)
+            End If
+        Next
+        fqlabel.Text = Format(quarters(0), "c")
+        sqlabel.Text = Format(quarters(1), "c")
+        tqlabel.Text = Format(quarters(2), "c")
+        frqlabel.Text = Format(quarters(3), "c")
+        otherlabel.Text = Format(other, "c")
+        totallabel.Text = Format(quarters(0) + quarters(1) + quarters(2) + quarters(3) + other, "c")
+    End Sub
+
+    ''' <summary>
+    ''' A weekly contribution replaces any other that the member has for the same Sunday and year.
+    ''' Its date is that Sunday: the first Sunday of the month, and a week more for each after it.
+    ''' </summary>
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        If TextBox1.Text = "" Or Not IsNumeric(TextBox1.Text) Or InStr(TextBox1.Text, "$") <> 0 Or InStr(TextBox1.Text, ",") <> 0 Then
+            MsgBox("Please enter amount as numeric, without the $ sign or a comma", MsgBoxStyle.Exclamation, "Warning")
+            Exit Sub
+        End If
+        If conlist1.SelectedIndex < 0 Or sundayCombo.SelectedIndex < 0 Or yearCombo.SelectedIndex < 0 Then
+            MsgBox("Please select a member, a Sunday and a year", MsgBoxStyle.Exclamation, "Warning")
+            Exit Sub
+        End If
+        Dim firstDay As Date = DateSerial(CInt(yearCombo.Text), sundayCombo.SelectedIndex \ 5 + 1, 1)
+        sundayDate = firstDay.AddDays((7 - firstDay.DayOfWeek) Mod 7 + 7 * (sundayCombo.SelectedIndex Mod 5)).ToShortDateString
+        m_dbConn.deleteStatment("delete from Contributions where MemberNumber = ? And [Year] = ? And ContributionType = 'weekly' And SundayID = ?", Nothing, parameters(Val(userString), yearString, sundayCombo.Text), "", False)
+        m_dbConn.updateCommand("insert into Contributions (MemberNumber, [Year], SundayID, ContributionDate, Amount, ContributionType, CheckNumOther) Values (?, ?, ?, ?, ?, 'weekly', ?)", "", Nothing, parameters(Val(userString), yearString, sundayCombo.Text, sundayDate, Val(TextBox1.Text), TextBox2.Text))
+        filldatagrid1()
+        fillquarterreport()
+        tab3atLoad()
+        TextBox1.Text = ""
+        TextBox2.Text = ""
+    End Sub
+
+    Private Sub conDateCombo_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles conDateCombo.DropDown
+        MonthCalendar2.Visible = True
+        MonthCalendar2.BringToFront()
+        MonthCalendar2.MaxSelectionCount = 1
+    End Sub
+
+    Private Sub MonthCalendar2_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateSelected
+        MonthCalendar2.Visible = False
+        conDateCombo.Items.Clear()
+        conDateCombo.Items.Add(MonthCalendar2.SelectionStart.Date.ToShortDateString)
+        conDateCombo.SelectedIndex = 0
+    End Sub
+
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
+        Dim dlgDelete As New deleteCon
+        dlgDelete.ShowDialog()
+        filldatagrid1()
+        filldatagrid2()
+        fillquarterreport()
+        tab3atLoad()
+    End Sub
+
+    '*** Reports tab ***
+
+    Private Function sumOf(ByVal sql As String, ByVal ParamArray values() As Object) As Double
+        Return Val(m_dbConn.SelectCommand(sql, Nothing, parameters(values)).Tables(0).Rows(0)(0).ToString)
+    End Function
+
+    ''' <summary>
+    ''' The stats of the current year: members, members giving, their share, the year's total, its
+    ''' average over the months so far, and this month's dollars.
+    ''' </summary>
+    Public Sub tab3atLoad()
+        Dim thisYear As String = Today.Year.ToString
+        Dim firstOfMonth As Date = DateSerial(Today.Year, Today.Month, 1)
+        Dim members As Double = sumOf("Select Count(*) from Contributors")
+        Dim givers As Double = sumOf("Select Count(*) from (Select Distinct MemberNumber from Contributions where [Year] = ?)", thisYear)
+        Dim total As Double = sumOf("Select Sum(Amount) from Contributions where [Year] = ?", thisYear)
+        Label16.Text = members.ToString
+        Label17.Text = givers.ToString
+        Label18.Text = Format(IIf(members = 0, 0, givers / members), "0.0%")
+        Label19.Text = Format(total, "c")
+        Label21.Text = Format(total / Today.Month, "c")
+        Label23.Text = "This Month , Dollars -(" & MonthName(Today.Month) & ")"
+        Label22.Text = Format(sumOf("Select Sum(Amount) from Contributions where ContributionDate >= ? And ContributionDate < ?", firstOfMonth, firstOfMonth.AddMonths(1)), "c")
+    End Sub
+
+    Private Sub yearEndCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yearEndCombo.SelectedIndexChanged
+        endYearText.Text = yearEndCombo.Text
+        endYearRecord = endYearText
+    End Sub
+
+    '*** Checkbook tab ***
+
+    Private Sub showCheckbook()
+    End Sub
 End Class

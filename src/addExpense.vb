@@ -23,7 +23,7 @@ Public Class addExpense
         Dim objDAL As New System.Data.OleDb.OleDbConnection(("Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " + (System.Environment.CurrentDirectory + "\talvetra.mdb")))
         ' Lists rows with no ExpenseListItem are skipped.
         Dim cmd As New System.Data.OleDb.OleDbCommand("Select ExpenseListItem from Lists where ExpenseListItem Is Not NULL", objDAL)
-        Dim rd As Data.OleDb.OleDbDataReader
+        Dim rd As System.Data.OleDb.OleDbDataReader
         'get items in the list
         objDAL.Open()
         rd = cmd.ExecuteReader()
