@@ -73,9 +73,13 @@ Namespace Global.System.Data.OleDb
                 pragma.ExecuteNonQuery()
             End Using
             If isNew Then
-                Using create As New Global.Mono.Data.Sqlite.SqliteCommand("PRAGMA journal_mode = WAL;" & IO.File.ReadAllText(script), Sqlite)
-                    create.ExecuteNonQuery()
-                End Using
+                For Each statement As String In IO.File.ReadAllText(script).Split(";"c)
+                    If statement.Trim() <> "" Then
+                        Using create As New Global.Mono.Data.Sqlite.SqliteCommand(statement, Sqlite)
+                            create.ExecuteNonQuery()
+                        End Using
+                    End If
+                Next
             End If
         End Sub
 
