@@ -748,8 +748,192 @@ Partial Public Class Form1
         endYearRecord = endYearText
     End Sub
 
+    Private Sub showReport(ByVal report As ReportDocument, ByVal data As DataTable)
+        Dim viewer As New ReportContainerForm
+        report.SetDataSource(data)
+        viewer.CrystalReportViewer1.ReportSource = report
+        viewer.Show()
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click, MenuItem11.Click
+        showReport(New Contributors, m_dbConn.SelectCommand("Select MemberNumber, FirstName, LastName, Address, City, State, Zip, Phone from Contributors Order By LastName, FirstName").Tables(0))
+    End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        showReport(New ContributorsDetails, m_dbConn.SelectCommand("Select MemberNumber, " & contributorColumns & " from Contributors Order By LastName, FirstName").Tables(0))
+    End Sub
+
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click, MenuItem13.Click
+        showReport(New ContributorsBirthDate, m_dbConn.SelectCommand("Select FirstName, LastName, Birthday, Spouse, SpouseBirthday from Contributors Order By LastName, FirstName").Tables(0))
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click, MenuItem12.Click
+        Dim phones As New phoneList
+        phones.Show()
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click, MenuItem14.Click
+        Dim birthdays As New This_Month_Birthdays
+        birthdays.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Each member's total for the year chosen in yearEndCombo, in newDataset's userLetterTbl, on
+    ''' crsRptUserReport with the organization of orginfo.dat and the year; the member's name and
+    ''' address stand in each row. A letter carries the signature, a receipt does not.
+    ''' </summary>
+    Private Sub showUserReport(ByVal hasSign As Boolean)
+        Dim letters As New newDataset
+        Dim report As New crsRptUserReport
+        Dim row As DataRow
+        Dim org As New Hashtable
+        Dim line As String
+        If IO.File.Exists(currentDirectory & "\orginfo.dat") Then
+            For Each line In IO.File.ReadAllLines(currentDirectory & "\orginfo.dat")
+                org(Split(line, "=")(0)) = Mid(line, InStr(line, "=") + 1)
+            Next
+        End If
+        For Each row In m_dbConn.SelectCommand("Select c.MemberNumber, c.FirstName, c.LastName, c.Spouse, c.Address, c.City, c.State, c.Zip, Sum(t.Amount) from Contributors c, Contributions t where c.MemberNumber = t.MemberNumber And t.[Year] = ? Group By c.MemberNumber, c.FirstName, c.LastName, c.Spouse, c.Address, c.City, c.State, c.Zip Order By c.LastName, c.FirstName", Nothing, parameters(yearEnd())).Tables(0).Rows
+            letters.userLetterTbl.AdduserLetterTblRow(row(0), row(1).ToString, row(2).ToString, row(3).ToString, row(4).ToString, row(5).ToString, row(6).ToString, row(7).ToString, row(8))
+        Next
+        report.SetParameterValue("paramOrgName", org("orgName"))
+        report.SetParameterValue("paramOrgAddrs", org("orgAddress"))
+        report.SetParameterValue("paramOrgCity", org("orgCity"))
+        report.SetParameterValue("paramOrgState", org("orgState"))
+        report.SetParameterValue("paramOrgZip", org("orgZip"))
+        report.SetParameterValue("paramYear", yearEnd())
+        report.SetParameterValue("paramFirstName", "")
+        report.SetParameterValue("paramLastName", "")
+        report.SetParameterValue("paramUserAddress", "")
+        report.SetParameterValue("hasSign", hasSign)
+        showReport(report, letters.userLetterTbl)
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click, MenuItem10.Click
+        showUserReport(False)
+    End Sub
+
+    Private Sub mnuWriteFormLetter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWriteFormLetter.Click
+        showUserReport(True)
+    End Sub
+
+    Private Sub mnuOrgInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOrgInfo.Click
+        Dim orgInfo As New frmUserInput
+        orgInfo.ShowDialog()
+    End Sub
+
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+        Dim mailingLabels As New labels
+        mailingLabels.Show()
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click, MenuItem7.Click
+        Dim writer As New Form2
+        writer.ShowDialog()
+    End Sub
+
     '*** Checkbook tab ***
 
+    ''' <summary>
+    ''' The register's balance, and this month's and this year's deposits and withdrawals.
+    ''' </summary>
     Private Sub showCheckbook()
+        Dim account As New CheckingAccount
+        Dim entry As Transaction
+        Dim sums(3) As Double
+        Dim kind As Integer
+        For Each entry In account.Transactions
+            If entry.TransactionDate.Year = Today.Year Then
+                kind = IIf(TypeOf entry Is Deposit, 0, 1)
+                sums(kind + 2) += Math.Abs(entry.Amount)
+                If entry.TransactionDate.Month = Today.Month Then sums(kind) += Math.Abs(entry.Amount)
+            End If
+        Next
+        lblCheckbookBalanceVal.Text = Format(account.EndingBalance, "c")
+        lblDepositsthismonthVal.Text = Format(sums(0), "c")
+        lblWithdrawlsthismonthVal.Text = Format(sums(1), "c")
+        lblDepositsthisyearVal.Text = Format(sums(2), "c")
+        lblWithdrawlsthisyearVal.Text = Format(sums(3), "c")
+    End Sub
+
+    Private Sub TabPage4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage4.Click
+        showCheckbook()
+    End Sub
+
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        If TabControl1.SelectedTab Is TabPage4 Then showCheckbook()
+    End Sub
+
+    Private Sub cmdCheckbook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCheckbook.Click
+        Dim register As New CheckBook
+        register.ShowDialog()
+        showCheckbook()
+    End Sub
+
+    '*** File, Preferences and Help menus ***
+
+    Private Sub regButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles regButton.Click, MenuItem22.Click
+        Dim reg As New Registeration
+        reg.ShowDialog()
+        showRegistration()
+    End Sub
+
+    ''' <summary>
+    ''' Takes a picture of the main window and prints it on the default printer.
+    ''' </summary>
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        m_PrintBitmap = New Bitmap(Me.Width, Me.Height)
+        Me.DrawToBitmap(m_PrintBitmap, New Rectangle(0, 0, Me.Width, Me.Height))
+        PrintDocument2.Print()
+    End Sub
+
+    Private Sub PrintDocument2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
+        Dim scale As Double = Math.Min(e.MarginBounds.Width / m_PrintBitmap.Width, e.MarginBounds.Height / m_PrintBitmap.Height)
+        e.Graphics.DrawImage(m_PrintBitmap, e.MarginBounds.Left, e.MarginBounds.Top, CInt(m_PrintBitmap.Width * scale), CInt(m_PrintBitmap.Height * scale))
+    End Sub
+
+    ''' <summary>
+    ''' Shows the options table through OleDbDataAdapter1, and saves it with the adapter on Save.
+    ''' </summary>
+    Private Sub MenuItem24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem24.Click
+        Dim options As New DataSet
+        Dim optionsForm As New Form
+        Dim grid As New DataGrid
+        Dim saveButton As New Button
+        OleDbDataAdapter1.Fill(options)
+        grid.DataSource = options.Tables("options")
+        grid.Dock = DockStyle.Fill
+        saveButton.Text = "Save"
+        saveButton.Dock = DockStyle.Bottom
+        saveButton.DialogResult = DialogResult.OK
+        optionsForm.Text = "Program Options"
+        optionsForm.Controls.Add(grid)
+        optionsForm.Controls.Add(saveButton)
+        If optionsForm.ShowDialog() = DialogResult.OK Then
+            optionsForm.BindingContext(options.Tables("options")).EndCurrentEdit()
+            OleDbDataAdapter1.Update(options)
+        End If
+    End Sub
+
+    Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
+        MsgBox(IO.File.ReadAllText(currentDirectory & "\help.txt"), MsgBoxStyle.Information, "Help")
+    End Sub
+
+    Private Sub MenuItem26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
+        MsgBox(Me.Text & vbCrLf & "Version " & Application.ProductVersion, MsgBoxStyle.Information, "About")
+    End Sub
+
+    Private Sub MenuItem28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem28.Click
+        PrintPreviewDialog11.Document = PrintDocument11
+        PrintPreviewDialog11.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The order form of orderform.txt, with the product id of ger as Registeration shows it.
+    ''' </summary>
+    Private Sub PrintDocument11_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument11.PrintPage
+        Dim productId As String = m_dbConn.SelectCommand("Select id from ger where number = 1").Tables(0).Rows(0)(0).ToString
+        If InStr(productId, "-") Then productId = Mid(productId, 1, InStr(productId, "-") - 1)
+        e.Graphics.DrawString(Replace(IO.File.ReadAllText(currentDirectory & "\orderform.txt"), "{id}", productId), New Font("Arial", 11), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
     End Sub
 End Class

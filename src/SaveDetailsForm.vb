@@ -67,6 +67,7 @@ Public Class SaveDetailsForm
                 CurrMonth = monthCombo.SelectedItem.ToString
                 CurrYear = YearCombo.SelectedItem.ToString
             Case "OPEN"
+                Me.DialogResult = DialogResult.OK
             Case "PRINT"
                 ' The document is attached before SetupReport fills its columns and data, so the
                 ' preview shows this month's report.
@@ -86,8 +87,8 @@ Public Class SaveDetailsForm
         Dim odc As New OleDbCommand
         Dim count As String
         Dim reply As MsgBoxResult
-        Dim income As Integer
-        Dim expense As Integer
+        Dim income As Double
+        Dim expense As Double
         Dim delim As String
         Dim delim1 As String
         Dim count3 As Integer
@@ -130,8 +131,6 @@ Public Class SaveDetailsForm
             odc.Parameters.AddWithValue("@Spare1", YearCombo.SelectedItem.ToString)
             sdr = odc.ExecuteReader
             income = 0
-            ' The running total is an Integer, so each sum is rounded to a whole number: 0 + 12.75
-            ' stores 13.
             While sdr.Read
                 income = income + Val(sdr.GetValue(0).ToString)
                 count3 = count3 + Val(sdr.GetValue(0).ToString)
@@ -149,9 +148,9 @@ Public Class SaveDetailsForm
 
 
             delim1 = "' , '"
-            ' Ending balance is income minus expense minus PrevBalance: 500 in, 200 out, previous
-            ' 100 gives 200.
-            income = income - PrevBalance
+            ' Ending balance is PrevBalance plus income minus expense: 500 in, 200 out, previous
+            ' 100 gives 400.
+            income = income + PrevBalance
 
             sql = "Update FinancialReportDetails set BeginBalance = ? , EndingBalance = ? , FRDetailDate = ? where MonthYear = ? And Spare1 = ?"
             odc.CommandText = sql
@@ -198,7 +197,7 @@ Public Class SaveDetailsForm
             delim = "' , '"
 
             'Save begin and ending balance data in database for selected month
-            expense = expense - Val(PrevBalance)
+            expense = expense + Val(PrevBalance)
             sql = "insert into FinancialReportDetails (MonthYear, Spare1, BeginBalance, EndingBalance, FRDetailDate )Values ( ?, ?, ?, ?, ?)"
             odc.CommandText = sql
             odc.Parameters.Clear()
@@ -264,9 +263,9 @@ Public Class SaveDetailsForm
         row(3) = " "
         customerTable.Rows.Add(row)
 
-        ' Each section opens its own connection to ledger.mdb in the current working directory,
+        ' Each section opens its own connection to talvetra.mdb in the current working directory,
         ' not DBConn, so the file location follows Environment.CurrentDirectory.
-        Dim connStr1 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\ledger.mdb"
+        Dim connStr1 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\talvetra.mdb"
         Dim myConnection As OleDbConnection = New OleDbConnection(connStr1)
         myConnection.Open()
         Dim myCommand As OleDbCommand = New OleDbCommand("Select Count(monthYear) FROM FinancialReport where monthYear = '" & "e" & "'", myConnection)
@@ -278,7 +277,7 @@ Public Class SaveDetailsForm
         End If
         myConnection.close()
 
-        Dim connStr2 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\ledger.mdb"
+        Dim connStr2 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\talvetra.mdb"
         Dim myConnection1 As OleDbConnection = New OleDbConnection(connStr2)
         myConnection1.Open()
         ' When pending 'e' rows exist the report lists them, whatever their year, instead of the
@@ -366,7 +365,7 @@ Public Class SaveDetailsForm
         row(3) = " "
         customerTable.Rows.Add(row)
 
-        Dim connStr3 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\ledger.mdb"
+        Dim connStr3 As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\talvetra.mdb"
         Dim myConnection2 As OleDbConnection = New OleDbConnection(connStr3)
         myConnection2.Open()
         ' Same choice as for income, so both sections come from the same rows.

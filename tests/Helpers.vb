@@ -30,7 +30,7 @@ Public Module Helpers
         GC.WaitForPendingFinalizers()
         GC.Collect()
         Dim here As String = AppDomain.CurrentDomain.BaseDirectory
-        For Each name As String In New String() {"talvetra.sql", "linc.txt"}
+        For Each name As String In New String() {"talvetra.sql", "linc.txt", "help.txt", "orderform.txt"}
             IO.File.Copy(IO.Path.Combine(here, name), IO.Path.Combine(ProgramFolder, name), True)
         Next
         For Each name As String In New String() {"talvetra.mdb", "talvetra.mdb-wal", "talvetra.mdb-shm", "orginfo.dat"}
