@@ -147,3 +147,24 @@ Public Module Helpers
         Return CStr(field.GetValue(box))
     End Function
 End Module
+
+Public Module Events
+    ''' <summary>
+    ''' Raises a control's event as a person's action raises it, through its protected On method.
+    ''' </summary>
+    Public Sub Raise(ByVal control As Object, ByVal method As String, ByVal args As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(control, New Object() {args})
+        Application.DoEvents()
+    End Sub
+End Module
+
+Public Module Controls
+    Public Function AllControls(ByVal parent As Control) As List(Of Control)
+        Dim result As New List(Of Control)
+        For Each child As Control In parent.Controls
+            result.Add(child)
+            result.AddRange(AllControls(child))
+        Next
+        Return result
+    End Function
+End Module
