@@ -48,10 +48,8 @@ Public Class This_Month_Birthdays
         Do While myReader.Read()
             ' A null birthday becomes an empty string and never matches.
             birthday = myReader.GetValue(2).ToString
-            ' The match is a text search for "M/" in the birthday's string form, not a date
-            ' comparison, so which rows pass depends on how the stored value formats through
-            ' ToString.
-            If InStr(birthday, current_month) <> 0 Then
+            ' The birthday is kept as a short date, so it falls in this month when it starts with "M/".
+            If InStr(birthday, current_month) = 1 Then
                 newRow = myTable1.NewRow
                 newRow(0) = myReader.GetValue(0).ToString
                 newRow(1) = myReader.GetValue(1).ToString
@@ -124,7 +122,7 @@ Public Class This_Month_Birthdays
 
         Do While myReader.Read()
             birthday = myReader.GetValue(2).ToString
-            If InStr(birthday, current_month) <> 0 Then
+            If InStr(birthday, current_month) = 1 Then
                 newRow = myTable1.NewRow
                 newRow(0) = myReader.GetValue(0).ToString
                 newRow(1) = myReader.GetValue(1).ToString
