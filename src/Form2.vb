@@ -6,7 +6,7 @@
 Public Class Form2
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents linesGrid As New DataGrid
+    Friend WithEvents linesGrid As New DataGridView
     Friend WithEvents balanceLabel As New Label
     Friend WithEvents expenseButton As New Button
     Friend WithEvents incomeButton As New Button
@@ -24,6 +24,7 @@ Public Class Form2
         Size = New Size(640, 420)
         linesGrid.Dock = DockStyle.Fill
         linesGrid.ReadOnly = True
+        linesGrid.AllowUserToAddRows = False
         balanceLabel.Dock = DockStyle.Top
         buttons.Dock = DockStyle.Bottom
         buttons.Height = 36

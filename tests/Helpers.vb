@@ -109,18 +109,24 @@ Public Module Helpers
     ''' </summary>
     Public Function WithDialogs(ByVal action As Action, ByVal handle As Func(Of Form, DialogResult)) As List(Of String)
         Dim messages As New List(Of String)
-        Dim seen As New List(Of Form)
+        Dim busy As New List(Of Form)
         Dim timer As New Timer
         timer.Interval = 50
+        ' Each form is handled from the message loop, so a handler may open dialogs of its own.
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If open Is church.My.MyProject.Forms.Form1 OrElse seen.Contains(open) OrElse Not open.Visible Then Continue For
-                                       Dim answer As DialogResult = handle(open)
-                                       If answer = DialogResult.None Then Continue For
-                                       seen.Add(open)
-                                       If open.GetType().Name.Contains("MessageBox") Then messages.Add(MessageText(open))
-                                       open.DialogResult = answer
-                                       If Not open.Modal Then open.Close()
+                                       If open Is church.My.MyProject.Forms.Form1 OrElse busy.Contains(open) OrElse Not open.Visible OrElse Not open.IsHandleCreated Then Continue For
+                                       busy.Add(open)
+                                       open.BeginInvoke(New Action(Sub()
+                                                                       Dim answer As DialogResult = handle(open)
+                                                                       If answer = DialogResult.None Then
+                                                                           busy.Remove(open)
+                                                                           Return
+                                                                       End If
+                                                                       If open.GetType().Name.Contains("MessageBox") Then messages.Add(MessageText(open))
+                                                                       open.DialogResult = answer
+                                                                       If Not open.Modal Then open.Close()
+                                                                   End Sub))
                                    Next
                                End Sub
         timer.Start()
