@@ -33,7 +33,7 @@ Public Module Helpers
         For Each name As String In New String() {"talvetra.sql", "linc.txt", "help.txt", "orderform.txt"}
             IO.File.Copy(IO.Path.Combine(here, name), IO.Path.Combine(ProgramFolder, name), True)
         Next
-        For Each name As String In New String() {"talvetra.mdb", "talvetra.mdb-wal", "talvetra.mdb-shm", "orginfo.dat"}
+        For Each name As String In New String() {"talvetra.mdb", "talvetra.mdb-journal", "orginfo.dat", "My Checkbook.dat", "Payee List.dat", "Income List.dat"}
             IO.File.Delete(IO.Path.Combine(ProgramFolder, name))
         Next
     End Sub
@@ -109,6 +109,7 @@ Public Module Helpers
     ''' </summary>
     Public Function WithDialogs(ByVal action As Action, ByVal handle As Func(Of Form, DialogResult)) As List(Of String)
         Dim messages As New List(Of String)
+        Dim failure As Exception = Nothing
         Dim busy As New List(Of Form)
         Dim timer As New Timer
         timer.Interval = 50
@@ -118,7 +119,13 @@ Public Module Helpers
                                        If open Is church.My.MyProject.Forms.Form1 OrElse busy.Contains(open) OrElse Not open.Visible OrElse Not open.IsHandleCreated Then Continue For
                                        busy.Add(open)
                                        open.BeginInvoke(New Action(Sub()
-                                                                       Dim answer As DialogResult = handle(open)
+                                                                       Dim answer As DialogResult
+                                                                       Try
+                                                                           answer = handle(open)
+                                                                       Catch ex As Exception
+                                                                           failure = ex
+                                                                           answer = DialogResult.Abort
+                                                                       End Try
                                                                        If answer = DialogResult.None Then
                                                                            busy.Remove(open)
                                                                            Return
@@ -137,6 +144,7 @@ Public Module Helpers
             timer.Stop()
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw New Exception("A dialog's handler failed", failure)
         Return messages
     End Function
 
