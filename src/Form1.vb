@@ -355,12 +355,18 @@ Partial Public Class Form1
 
         showRegistration()
         If Not registered And m_dbConn.SelectCommand("Select [first] from ger where number = 1").Tables(0).Rows(0)(0).ToString = "100" Then
-            closerit = True
             Dim reg As New Registeration
             reg.ShowDialog()
             showRegistration()
-            If Not registered Then Me.Close()
+            closerit = Not registered
         End If
+    End Sub
+
+    ''' <summary>
+    ''' An unregistered copy whose evaluation has expired closes once it is shown.
+    ''' </summary>
+    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        If closerit Then Me.Close()
     End Sub
 
     Private Sub showError(ByVal ErrString As String)

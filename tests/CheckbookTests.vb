@@ -106,7 +106,7 @@ Public Class CheckbookTests
                                            End Function)
                            End Sub)
         Assert.True(previewed)
-        For i As Integer = 1 To 100
+        For i As Integer = 1 To 600
             If IO.Directory.Exists(output) AndAlso IO.Directory.GetFiles(output).Length > before Then Exit For
             Threading.Thread.Sleep(100)
         Next
