@@ -571,17 +571,24 @@ Partial Public Class Form1
         navigate(conList, sender, Button3, Button4, Button2)
     End Sub
 
-    Private Sub birthdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles birthdateButton.Click
-        MonthCalendar1.Visible = True
-        MonthCalendar1.BringToFront()
-        MonthCalendar1.MaxSelectionCount = 1
+    ''' <summary>
+    ''' The calendars of the birthday and of an other contribution show on their button or
+    ''' drop-down, and put the date picked into their combo, as MonthCalendar3 does for datecombo2.
+    ''' </summary>
+    Private Sub showCalendar(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles birthdateButton.Click, conDateCombo.DropDown
+        Dim calendar As MonthCalendar = IIf(sender Is birthdateButton, MonthCalendar1, MonthCalendar2)
+        calendar.Visible = True
+        calendar.BringToFront()
+        calendar.MaxSelectionCount = 1
     End Sub
 
-    Private Sub MonthCalendar1_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected
-        MonthCalendar1.Visible = False
-        dateCombo.Items.Clear()
-        dateCombo.Items.Add(MonthCalendar1.SelectionStart.Date.ToShortDateString)
-        dateCombo.SelectedIndex = 0
+    Private Sub calendar_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected, MonthCalendar2.DateSelected
+        Dim calendar As MonthCalendar = sender
+        Dim combo As ComboBox = IIf(calendar Is MonthCalendar1, dateCombo, conDateCombo)
+        calendar.Visible = False
+        combo.Items.Clear()
+        combo.Items.Add(calendar.SelectionStart.Date.ToShortDateString)
+        combo.SelectedIndex = 0
     End Sub
 
     Private Sub btnSpousesbirthday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpousesbirthday.Click
@@ -700,19 +707,6 @@ Partial Public Class Form1
         tab3atLoad()
         TextBox1.Text = ""
         TextBox2.Text = ""
-    End Sub
-
-    Private Sub conDateCombo_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles conDateCombo.DropDown
-        MonthCalendar2.Visible = True
-        MonthCalendar2.BringToFront()
-        MonthCalendar2.MaxSelectionCount = 1
-    End Sub
-
-    Private Sub MonthCalendar2_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar2.DateSelected
-        MonthCalendar2.Visible = False
-        conDateCombo.Items.Clear()
-        conDateCombo.Items.Add(MonthCalendar2.SelectionStart.Date.ToShortDateString)
-        conDateCombo.SelectedIndex = 0
     End Sub
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click

@@ -115,6 +115,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
         Public Sub New()
             Grid.Dock = System.Windows.Forms.DockStyle.Fill
             Grid.ReadOnly = True
+            Grid.AllowUserToAddRows = False
             Parameters.Dock = System.Windows.Forms.DockStyle.Right
             Parameters.Width = 250
             Controls.Add(Grid)
