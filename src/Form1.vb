@@ -915,6 +915,11 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
+        Dim reg As New Registeration
+        reg.Button2_Click(sender, e)
+    End Sub
+
     Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
         MsgBox(IO.File.ReadAllText(currentDirectory & "\help.txt"), MsgBoxStyle.Information, "Help")
     End Sub

@@ -113,7 +113,7 @@ Public Class Registeration
         Me.Dispose()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Friend Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         System.Diagnostics.Process.Start("http://www.melranix.com/contribution.htm")
     End Sub
     Private Sub generateKey()
