@@ -73,10 +73,7 @@ Public Module Helpers
     ''' </summary>
     Public Function StartProgram(Optional ByVal setup As Action = Nothing) As church.Form1
         FreshDatabase()
-        If setup IsNot Nothing Then
-            Sql("Select Count(*) from ger")
-            setup()
-        End If
+        If setup IsNot Nothing Then setup()
         Return Restart()
     End Function
 
