@@ -616,7 +616,7 @@ Partial Public Class Form1
         If Trim(emailTxtBox.Text) = "" Then
             MsgBox("This contributor has no email address", MsgBoxStyle.Information, "Send Email")
         Else
-            System.Diagnostics.Process.Start("mailto:" & Trim(emailTxtBox.Text))
+            openLink("mailto:" & Trim(emailTxtBox.Text))
         End If
     End Sub
 
@@ -918,6 +918,10 @@ Partial Public Class Form1
     Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
         Dim reg As New Registeration
         reg.Button2_Click(sender, e)
+    End Sub
+
+    Private Sub MenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
+        openLink("mailto:")
     End Sub
 
     Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click

@@ -114,7 +114,7 @@ Public Class Registeration
     End Sub
 
     Friend Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        System.Diagnostics.Process.Start("http://www.melranix.com/contribution.htm")
+        openLink("http://www.melranix.com/contribution.htm")
     End Sub
     Private Sub generateKey()
         key = ""

@@ -69,4 +69,16 @@ Module modGeneral
             Application.Exit()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Opens a link (a web address or mailto:) with the system's handler; Mono's Process.Start
+    ''' can't open links, so there it is handed to xdg-open.
+    ''' </summary>
+    Public Sub openLink(ByVal link As String)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Process.Start("xdg-open", link)
+        Else
+            Process.Start(link)
+        End If
+    End Sub
 End Module

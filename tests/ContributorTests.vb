@@ -125,10 +125,27 @@ Public Class ContributorTests
     End Sub
 
     <Fact>
-    Public Sub SendEmailWithoutAnAddressSaysSo()
+    Public Sub SendEmailHandsTheAddressToTheLinkHandlerOrSaysThereIsNone()
         Dim main As church.Form1 = StartProgram()
         AddContributor(main, "Ann", "Adams")
-        Dim messages As List(Of String) = Answering(DialogResult.OK, Sub() Raise(main.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.LinkLabel1.Links(0))))
-        Assert.Equal("This contributor has no email address", Assert.Single(messages))
+        Dim sendEmail As Action = Sub() Raise(main.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.LinkLabel1.Links(0)))
+        Assert.Equal("This contributor has no email address", Assert.Single(Answering(DialogResult.OK, sendEmail)))
+        ' A script first on PATH stands in for the system's handler and records the link it is given.
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "linkhandler")
+        Dim record As String = IO.Path.Combine(folder, "link")
+        IO.Directory.CreateDirectory(folder)
+        IO.File.Delete(record)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > " & record & ".new && mv " & record & ".new " & record & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(folder, "xdg-open")).WaitForExit()
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
+        main.emailTxtBox.Text = "ann@example.org"
+        sendEmail()
+        Environment.SetEnvironmentVariable("PATH", path)
+        For i As Integer = 1 To 100
+            If IO.File.Exists(record) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("mailto:ann@example.org", IO.File.ReadAllText(record).Trim())
     End Sub
 End Class
