@@ -883,7 +883,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         m_PrintBitmap = New Bitmap(Me.Width, Me.Height)
-        Me.DrawToBitmap(m_PrintBitmap, New Rectangle(0, 0, Me.Width, Me.Height))
+        Graphics.FromImage(m_PrintBitmap).CopyFromScreen(Me.Location, Point.Empty, Me.Size)
         PrintDocument2.Print()
     End Sub
 

@@ -98,7 +98,7 @@ Public Class Registeration
 
         Else
             MsgBox("Your Registeration Code is Incorrect", MsgBoxStyle.Exclamation, "Registration Error")
-            Me.Hide()
+            Me.Close()
             Exit Sub
         End If
         Dim mycon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Form1.currentDirectory & "\talvetra.mdb")

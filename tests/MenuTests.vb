@@ -34,6 +34,7 @@ Public Class MenuTests
         Assert.False(expired)
         Assert.Equal(0, Sql("Select Count (dorwssap) from ger").Rows(0)(0))
         Assert.True(main.RegLabel.Visible)
+        Assert.True(main.Enabled)
     End Sub
 
     <Fact>
@@ -85,6 +86,14 @@ Public Class MenuTests
     Public Sub PrintScreenAndTheOrderFormPrint()
         Dim main As church.Form1 = StartProgram()
         Assert.True(Printed(Sub() Click(main.MenuItem2)))
+        Dim picture As Bitmap = GetType(church.Form1).GetField("m_PrintBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
+        Dim colours As New HashSet(Of Integer)
+        For x As Integer = 0 To picture.Width - 1 Step 8
+            For y As Integer = 0 To picture.Height - 1 Step 8
+                colours.Add(picture.GetPixel(x, y).ToArgb())
+            Next
+        Next
+        Assert.True(colours.Count > 1)
         Dim previewed As PrintDocument = Nothing
         Dim looks As Integer = 0
         WithDialogs(Sub() Click(main.MenuItem28),
