@@ -320,7 +320,7 @@ Partial Public Class Form1
     ''' </summary>
     Private m_PrintBitmap As Image
     Private Const contributorColumns As String = "Mr, FirstName, MiddleI, LastName, Family, Address, City, State, Zip, Phone, Email, Comments, SSNumber, Spouse, Birthday, SpouseBirthday, Picture"
-    Private picturePath As String
+    Private picturePath As String = ""
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CheckPrivileges()
@@ -480,15 +480,15 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The shown fields in the order of contributorColumns, then the member number; an empty field
-    ''' is stored as Null.
+    ''' is stored as empty text.
     ''' </summary>
     Private Function contributorParameters() As OleDbParameter()
         Dim values As New ArrayList
         Dim field As Control
         For Each field In contributorFields()
-            values.Add(IIf(field.Text = "", DBNull.Value, field.Text))
+            values.Add(field.Text)
         Next
-        values.Add(IIf(picturePath = "", DBNull.Value, picturePath))
+        values.Add(picturePath)
         values.Add(CInt(memberNoTxtBox.Text))
         Return parameters(values.ToArray())
     End Function

@@ -19,7 +19,7 @@ Public Class ContributorTests
         main = Restart()
         Assert.Equal(New Object() {"Adams, Bob", "Zeller, Ann"}, main.conList.Items.Cast(Of Object).ToArray())
         Assert.Equal("555-0100", Sql("Select Phone from Contributors where MemberNumber = 1").Rows(0)(0))
-        Assert.True(IsDBNull(Sql("Select City from Contributors where MemberNumber = 1").Rows(0)(0)))
+        Assert.Equal("", Sql("Select City from Contributors where MemberNumber = 1").Rows(0)(0))
     End Sub
 
     <Fact>
@@ -97,7 +97,7 @@ Public Class ContributorTests
         Assert.Equal("3/21/1960", Sql("Select Birthday from Contributors").Rows(0)(0))
         Assert.Equal("7/4/1962", Sql("Select SpouseBirthday from Contributors").Rows(0)(0))
         Click(main.MenuItem16)
-        Assert.True(IsDBNull(Sql("Select Birthday from Contributors").Rows(0)(0)))
+        Assert.Equal("", Sql("Select Birthday from Contributors").Rows(0)(0))
     End Sub
 
     <Fact>
@@ -121,7 +121,7 @@ Public Class ContributorTests
         Assert.Equal(file, Sql("Select Picture from Contributors").Rows(0)(0))
         Click(main.MenuItem17)
         Assert.Null(main.Viewer1.Image)
-        Assert.True(IsDBNull(Sql("Select Picture from Contributors").Rows(0)(0)))
+        Assert.Equal("", Sql("Select Picture from Contributors").Rows(0)(0))
     End Sub
 
     <Fact>

@@ -118,12 +118,19 @@ Public Class ReportTests
     <Fact>
     Public Sub LabelsShowTheChosenContributors()
         Dim main As church.Form1 = WithContributions()
+        ' Add asks only for the last name: a contributor without a first name has a label too.
+        Click(main.buttonNew)
+        main.lastNameTxtBox.Text = "Dee"
+        main.addressTxtBox.Text = "4 Elm St"
+        Click(main.buttonAdd)
         Click(main.MenuItem6)
         Dim sheet As church.labels = Application.OpenForms.OfType(Of church.labels).Single()
         Click(sheet.Button1)
         Dim report = Shown(Sub() Click(sheet.Button2))
         sheet.Close()
         Assert.IsType(Of church.CrystalReport1)(report)
-        Assert.Equal(3, report.DataSource.Rows.Count)
+        Assert.Equal(4, report.DataSource.Rows.Count)
+        Assert.Contains("    Dee", Column(report, "FirstName"))
+        Assert.Contains("  4 Elm St", Column(report, "Address"))
     End Sub
 End Class
