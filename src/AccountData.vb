@@ -169,9 +169,11 @@ Public Class AccountData
             If Not (_transactions Is Nothing) Then _transactions.Clear()
             data = sr.ReadLine()
             While Not data = Nothing  ' reading from file
-                ' Fields are split on commas with no quoting, so a payee or memo must not contain
-                ' a comma.
-                fields = Split(data, ",")  ' Create transaction from string
+                ' Fields are split on commas; a number, payee or memo in double quotes may
+                ' hold commas of its own.
+                Dim parser As New FileIO.TextFieldParser(New StringReader(data))
+                parser.SetDelimiters(",")
+                fields = parser.ReadFields()  ' Create transaction from string
                 Dim t As Transaction = CreateTransaction(fields)
                 _transactions.Add(t) ' Store trans. in list
                 data = sr.ReadLine()
@@ -192,22 +194,29 @@ Public Class AccountData
         Dim data As String
         For Each trans In _transactions
             ' Each record has seven fields: number, date, payee, status, payment, deposit, memo.
-            data = Trim(trans.Number) & "," & Trim(trans.TransactionDate.ToShortDateString()) & "," & Trim(trans.Payee) & "," & IIf(Trim(trans.StatusCode) Is Nothing, " ", Trim(trans.StatusCode)).ToString()
+            data = Quoted(trans.Number) & "," & Trim(trans.TransactionDate.ToShortDateString()) & "," & Quoted(trans.Payee) & "," & IIf(Trim(trans.StatusCode) Is Nothing, " ", Trim(trans.StatusCode)).ToString()
             ' A withdrawal puts its amount in field 4 with field 5 blank, and a deposit does the
-            ' reverse. CreateTransaction uses this to tell the two apart.
+            ' reverse. CreateTransaction uses this to tell the two apart. The amount is written
+            ' with "." as the decimal point, as Val reads it back.
             If TypeOf trans Is Withdrawal Then
-                data = data & "," & trans.Amount.ToString & ", , "
+                data = data & "," & trans.Amount.ToString(Globalization.CultureInfo.InvariantCulture) & ", , "
             Else
-                data = data & ", ," & trans.Amount.ToString & ","
+                data = data & ", ," & trans.Amount.ToString(Globalization.CultureInfo.InvariantCulture) & ","
             End If
 
-            data = data & Trim(trans.Memo)
+            data = data & Quoted(trans.Memo)
             sw.WriteLine(data)
         Next
         fs.Close()
         fs = Nothing
         sw = Nothing
     End Sub
+    ''' <summary>
+    ''' The trimmed text in double quotes, each quote in it doubled, so a comma stays in its field.
+    ''' </summary>
+    Private Function Quoted(ByVal text As String) As String
+        Return """" & Replace(Trim(text), """", """""") & """"
+    End Function
     Private Function FullFileName(ByVal name As String) As String
         Return _path & "\" & name
     End Function

@@ -375,6 +375,9 @@ Public Class CheckBook
             Dim temp As Transaction
 
             temp = CType(lstRegister.SelectedItem, Transaction)
+            ' A transaction already taken out for editing goes back once this one is taken out.
+            Dim previous As Transaction = Nothing
+            If _editMode Then previous = _tempTransaction
 
             ' Set the edit mode flag value. This results in 'EditMode' = True
             _editMode = True
@@ -414,6 +417,7 @@ Public Class CheckBook
             ' If the user cancels instead of pressing "Enter", 'CancelEdit'
             ' adds it back and the list gets refreshed.
             Acct.Remove(temp)
+            If Not previous Is Nothing Then Acct.Add(previous)
             lstRegister.Items.Remove(temp)
 
             LoadDisplayData()

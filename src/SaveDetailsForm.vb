@@ -75,8 +75,8 @@ Public Class SaveDetailsForm
                 tabularreport1.formlabel = False
                 tabularreport1.countOfLabels = 1
                 SetupReport()
-                PrintPreviewDialog1.ShowDialog()
                 PrintPreviewDialog1.WindowState = FormWindowState.Maximized
+                PrintPreviewDialog1.ShowDialog()
         End Select
         ' The form closes after every mode, including when saveit returned early.
         Me.close()
@@ -165,12 +165,13 @@ Public Class SaveDetailsForm
             odc.Parameters.AddWithValue("@Spare1", YearCombo.SelectedItem.ToString)
             odc.ExecuteNonQuery()
             ' Runs only after both balance queries, because it relabels the pending 'e' rows to
-            ' the chosen month; summing afterwards would find none. The match is on MonthYear
-            ' alone, so pending rows of every year are moved and marked Spare2 = '1'.
-            sql = "Update FinancialReport Set Spare2 = '1' , MonthYear = ? ,Spare1 = ? where MonthYear = 'e' "
+            ' the chosen month; summing afterwards would find none. Only the pending rows of the
+            ' chosen year, those summed above, are moved and marked Spare2 = '1'.
+            sql = "Update FinancialReport Set Spare2 = '1' , MonthYear = ? ,Spare1 = ? where MonthYear = 'e' And Spare1 = ?"
             odc.CommandText = sql
             odc.Parameters.Clear()
             odc.Parameters.AddWithValue("@MonthYear", monthCombo.SelectedItem.ToString)
+            odc.Parameters.AddWithValue("@Spare1", YearCombo.SelectedItem.ToString)
             odc.Parameters.AddWithValue("@Spare1", YearCombo.SelectedItem.ToString)
             odc.ExecuteNonQuery()
         Else
@@ -207,12 +208,13 @@ Public Class SaveDetailsForm
             odc.Parameters.AddWithValue("@EndingBalance", Trim(Str(expense)))
             odc.Parameters.AddWithValue("@FRDetailDate", DateTime.Today.Date.ToString)
             odc.ExecuteNonQuery()
-            ' Must stay after the insert and the sums: pending 'e' rows of any year take the
-            ' chosen month and year here.
-            sql = "Update FinancialReport Set Spare2 = '1' , MonthYear = ?, Spare1 = ? where MonthYear = 'e' "
+            ' Must stay after the insert and the sums: the pending 'e' rows of the chosen year
+            ' take the chosen month here.
+            sql = "Update FinancialReport Set Spare2 = '1' , MonthYear = ?, Spare1 = ? where MonthYear = 'e' And Spare1 = ?"
             odc.CommandText = sql
             odc.Parameters.Clear()
             odc.Parameters.AddWithValue("@MonthYear", monthCombo.SelectedItem.ToString)
+            odc.Parameters.AddWithValue("@Spare1", YearCombo.SelectedItem.ToString)
             odc.Parameters.AddWithValue("@Spare1", YearCombo.SelectedItem.ToString)
             odc.ExecuteNonQuery()
         End If

@@ -112,7 +112,7 @@ Public NotInheritable Class TransactionReport
         Dim start As Date = DateAdd(DateInterval.Month, -3, dateNow).ToShortDateString
         ' endDate is the last day of the current month, so items dated later this month are
         ' included. For example, on 15 May this covers 15 Feb through 31 May.
-        Dim endDate As Date = CDate("#" & dateNow.Month.ToString & "/" & Date.DaysInMonth(dateNow.Year, dateNow.Month).ToString & "/" & dateNow.Year.ToString & "#")
+        Dim endDate As Date = DateSerial(dateNow.Year, dateNow.Month, Date.DaysInMonth(dateNow.Year, dateNow.Month))
 
         Dim subSet As New TransactionList
         For Each item As Transaction In trans
@@ -130,7 +130,7 @@ Public NotInheritable Class TransactionReport
         Dim dateNow As Date = Date.Now
         Dim start As Date = DateAdd(DateInterval.Month, -6, dateNow).ToShortDateString
         ' Same window as GetLast3Months, but starting six months back.
-        Dim endDate As Date = CDate("#" & dateNow.Month.ToString & "/" & Date.DaysInMonth(dateNow.Year, dateNow.Month).ToString & "/" & dateNow.Year.ToString & "#")
+        Dim endDate As Date = DateSerial(dateNow.Year, dateNow.Month, Date.DaysInMonth(dateNow.Year, dateNow.Month))
 
         Dim subSet As New TransactionList
         For Each item As Transaction In trans
@@ -148,7 +148,7 @@ Public NotInheritable Class TransactionReport
         Dim dateNow As Date = Date.Now
         Dim start As Date = DateAdd(DateInterval.Month, -12, dateNow).ToShortDateString
         ' Same window as GetLast3Months, but starting twelve months back.
-        Dim endDate As Date = CDate("#" & dateNow.Month.ToString & "/" & Date.DaysInMonth(dateNow.Year, dateNow.Month).ToString & "/" & dateNow.Year.ToString & "#")
+        Dim endDate As Date = DateSerial(dateNow.Year, dateNow.Month, Date.DaysInMonth(dateNow.Year, dateNow.Month))
 
         Dim subSet As New TransactionList
         For Each item As Transaction In trans
@@ -248,11 +248,14 @@ Public NotInheritable Class TransactionReport
 
         Next
 
-        PrintSummery(firstItem, lastItem - 1, e)
+        ' A report with no transactions has no balance to show.
+        If lastItem > firstItem Then PrintSummery(firstItem, lastItem - 1, e)
 
         ' HasMorePages tells PrintDocument whether to raise PrintPage again for the next page.
+        ' After the last page the counter starts again at 1, so the report can be printed again.
         If _currentPage >= totalPages Then
             e.HasMorePages = False
+            _currentPage = 1
         Else
             e.HasMorePages = True
             _currentPage += 1
@@ -270,8 +273,9 @@ Public NotInheritable Class TransactionReport
         ' The 72 spaces push the page number toward the right edge in the fixed-width font.
         ' For example, page 3 prints as "Page 3".
         prtText = Date.Now.ToShortDateString & Spaces(72) & Format(_currentPage, "Page ###") & vbCrLf & vbCrLf & _
-            "Account Transactions" & vbCrLf & vbCrLf & _
-            _transactions.Item(firstItemIndex).TransactionDate.ToShortDateString & " Through " & _transactions.Item(lastItemIndex).TransactionDate.ToShortDateString() & vbCrLf & vbCrLf
+            "Account Transactions" & vbCrLf & vbCrLf
+        ' The date range is shown only when the page has transactions.
+        If lastItemIndex >= firstItemIndex Then prtText &= _transactions.Item(firstItemIndex).TransactionDate.ToShortDateString & " Through " & _transactions.Item(lastItemIndex).TransactionDate.ToShortDateString() & vbCrLf & vbCrLf
 
         g.DrawString(prtText, _font, Brushes.Black, arg.MarginBounds.Left, arg.MarginBounds.Top)
 

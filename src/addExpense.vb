@@ -19,7 +19,7 @@ Public Class addExpense
         Me.MinimizeBox = False
         Me.MonthCalendar1.Visible = False
         'show date
-        ComboBox2.Text = Date.Today.Month.ToString + "/" + Date.Today.Day.ToString + "/" + Date.Today.Year.ToString
+        ComboBox2.Text = Date.Today.ToShortDateString
         Dim objDAL As New System.Data.OleDb.OleDbConnection(("Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " + (System.Environment.CurrentDirectory + "\talvetra.mdb")))
         ' Lists rows with no ExpenseListItem are skipped.
         Dim cmd As New System.Data.OleDb.OleDbCommand("Select ExpenseListItem from Lists where ExpenseListItem Is Not NULL", objDAL)
@@ -83,15 +83,15 @@ Public Class addExpense
         If ComboBox1.SelectedIndex = -1 And ComboBox1.Text = "" Then
             MsgBox("Please select a description", , "Error")
             Exit Sub
-        ElseIf amount.Text = "" Then
+        ElseIf Not IsNumeric(amount.Text) Then
             MsgBox("Please enter an amount", , "Error")
             Exit Sub
         End If
 
         Dim earamount, date1, descrip As String
         earamount = amount.Text
-        ' Until a calendar date is picked, ComboBox2 has no items, and the date is the
-        ' month/day/year text set on load, with no leading zeros.
+        ' Until a calendar date is picked, ComboBox2 has no items, and the date is today's short
+        ' date set on load, written as a calendar pick is.
         If ComboBox2.SelectedIndex = -1 Then
             date1 = ComboBox2.Text
         Else
@@ -118,7 +118,7 @@ Public Class addExpense
         Dim cmdAddExp As New System.Data.OleDb.OleDbCommand("insert into FinancialReport (FRDate, Description, Amount, AmountType) Values (?, ?, ?, ?)", objDALExp)
         cmdAddExp.Parameters.AddWithValue("@FRDate", date1)
         cmdAddExp.Parameters.AddWithValue("@Description", descrip)
-        ' The amount is passed as typed. Only emptiness is checked above.
+        ' The amount is passed as typed; it was checked above to be a number.
         cmdAddExp.Parameters.AddWithValue("@Amount", earamount)
         ' This fixed value marks the FinancialReport row as an expense.
         cmdAddExp.Parameters.AddWithValue("@AmountType", "Expense")

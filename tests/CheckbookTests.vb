@@ -69,6 +69,13 @@ Public Class CheckbookTests
         UseCheckbook(main, Sub(book)
                                Deposit(book, Today, "500")
                                Withdraw(book, Today, "120")
+                               ' Editing one and then another leaves both in the account when the edit is cancelled.
+                               book.lstRegister.SelectedIndex = 0
+                               Click(book.btnEdit)
+                               book.lstRegister.SelectedIndex = 0
+                               Click(book.btnEdit)
+                               Click(book.btnDepositCancel)
+                               Assert.Equal(2, Register(book).Count)
                                book.lstRegister.SelectedIndex = 0
                                Click(book.btnEdit)
                                book.tabCheckBook.SelectedTab = book.tabDeposit
@@ -117,17 +124,51 @@ Public Class CheckbookTests
     Public Sub ReportDateRangesAndTheSavedFile()
         StartProgram()
         Dim account As New church.CheckingAccount
-        account.Add(New church.Deposit("Offering", Today, 100, "", "", church.Transaction.EnumStatus.UnReconciled))
+        account.Add(New church.Deposit("Smith, John", Today, 100, "rent, May", "", church.Transaction.EnumStatus.UnReconciled))
         account.Add(New church.Deposit("Offering", Today.AddMonths(-2), 200, "", "", church.Transaction.EnumStatus.UnReconciled))
         account.Add(New church.Withdrawal("Rent", Today.AddYears(-1), 50, "", "101", church.Transaction.EnumStatus.Cleared))
         account.UpdateTransactions()
         Dim saved As church.TransactionList = New church.CheckingAccount().Transactions
         Assert.Equal(3, saved.Count)
         Assert.Equal(-50.0, saved.Item(0).Amount)
+        Assert.Equal("Smith, John", saved.Item(2).Payee)
+        Assert.Equal("rent, May", saved.Item(2).Memo)
+        Assert.Equal(100.0, saved.Item(2).Amount)
         Dim inRange = Function(range As church.TransactionReport.DateRange) CType(GetType(church.TransactionReport).GetField("_transactions", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(New church.TransactionReport(saved, range)), church.TransactionList).Count
         Assert.Equal(3, inRange(church.TransactionReport.DateRange.AllDates))
         Assert.Equal(1, inRange(church.TransactionReport.DateRange.CurrentMonth))
         Assert.Equal(2, inRange(church.TransactionReport.DateRange.Last3Months))
         Assert.Equal(2, inRange(church.TransactionReport.DateRange.Last6MOnths))
+        ' Under a day-first culture with a decimal comma the file and the ranges still come out right.
+        account = New church.CheckingAccount
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            account.Transactions.Item(1).Amount = 12.5
+            account.UpdateTransactions()
+            Assert.Equal(12.5, New church.CheckingAccount().Transactions.Item(1).Amount)
+            Assert.Equal(2, inRange(church.TransactionReport.DateRange.Last3Months))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheReportPrintsAgainFromItsFirstPageAndPrintsWhenEmpty()
+        Dim many As New church.TransactionList
+        For i As Integer = 1 To 150
+            many.Add(New church.Deposit("Offering", Today.AddDays(-i), i, "", "", church.Transaction.EnumStatus.UnReconciled))
+        Next
+        Dim pages = Function(report As church.TransactionReport) As Integer
+                        Dim document As PrintDocument = CType(GetType(church.TransactionReport).GetField("_printDoc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), PrintDocument)
+                        Dim controller As New PreviewPrintController
+                        document.PrintController = controller
+                        report.Print()
+                        Return controller.GetPreviewPageInfo().Length
+                    End Function
+        Dim twice As New church.TransactionReport(many, church.TransactionReport.DateRange.AllDates)
+        Dim first As Integer = pages(twice)
+        Assert.True(first > 1)
+        Assert.Equal(first, pages(twice))
+        Assert.Equal(1, pages(New church.TransactionReport(New church.TransactionList, church.TransactionReport.DateRange.CurrentMonth)))
     End Sub
 End Class

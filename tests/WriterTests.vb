@@ -22,22 +22,22 @@ Public Class WriterTests
                     End Function)
     End Sub
 
-    Private Sub AddExpenses(ByVal shown As church.Form2, ByVal ParamArray lines() As String)
-        WithDialogs(Sub() Click(shown.expenseButton),
-                    Function(dialog)
-                        If dialog.GetType().Name.Contains("MessageBox") Then Return DialogResult.OK
-                        Dim expense As church.addExpense = TryCast(dialog, church.addExpense)
-                        If expense Is Nothing Then Return DialogResult.None
-                        For i As Integer = 0 To lines.Length - 1 Step 2
-                            expense.ComboBox1.SelectedIndex = -1
-                            expense.ComboBox1.Text = lines(i)
-                            expense.amount.Text = lines(i + 1)
-                            Click(expense.Button1)
-                        Next
-                        Click(expense.Button2)
-                        Return DialogResult.None
-                    End Function)
-    End Sub
+    Private Function AddExpenses(ByVal shown As church.Form2, ByVal ParamArray lines() As String) As List(Of String)
+        Return WithDialogs(Sub() Click(shown.expenseButton),
+                           Function(dialog)
+                               If dialog.GetType().Name.Contains("MessageBox") Then Return DialogResult.OK
+                               Dim expense As church.addExpense = TryCast(dialog, church.addExpense)
+                               If expense Is Nothing Then Return DialogResult.None
+                               For i As Integer = 0 To lines.Length - 1 Step 2
+                                   expense.ComboBox1.SelectedIndex = -1
+                                   expense.ComboBox1.Text = lines(i)
+                                   expense.amount.Text = lines(i + 1)
+                                   Click(expense.Button1)
+                               Next
+                               Click(expense.Button2)
+                               Return DialogResult.None
+                           End Function)
+    End Function
 
     ''' <summary>
     ''' Opens SaveDetailsForm through button, chooses the month there and presses its first button;
@@ -110,6 +110,30 @@ Public Class WriterTests
         Assert.Contains("overwrite", Assert.Single(Details(shown.saveButton, "October")))
         Assert.Equal(1, Sql("Select Count(*) from FinancialReportDetails").Rows(0)(0))
         Assert.Equal(140.0, Sql("Select EndingBalance from FinancialReportDetails").Rows(0)(0))
+        ' The next month begins from October's balance.
+        AddIncome(shown, "Offering", "60")
+        Details(shown.saveButton, "November")
+        Assert.Equal(200.0, Sql("Select EndingBalance from FinancialReportDetails where MonthYear = 'November'").Rows(0)(0))
+        ' A line written for another year stays to be saved with that year.
+        church.DeclarationModule.CurrYear = "2025"
+        AddIncome(shown, "Offering", "5")
+        Details(shown.saveButton, "December")
+        Assert.Equal(200.0, Sql("Select EndingBalance from FinancialReportDetails where MonthYear = 'December'").Rows(0)(0))
+        Assert.Equal("2025", Sql("Select Spare1 from FinancialReport where MonthYear = 'e'").Rows(0)(0))
+        shown.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnExpenseNeedsANumberAndIsDatedAsTheCalendarDatesIt()
+        Dim shown As church.Form2 = Writer()
+        Assert.Equal("Please enter an amount", Assert.Single(AddExpenses(shown, "Rent", "ten")))
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            AddExpenses(shown, "Rent", "20")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        End Try
+        Assert.Equal(Today.ToString("dd/MM/yyyy"), Assert.Single(Sql("Select FRDate from FinancialReport").Rows.Cast(Of DataRow)).Item(0))
         shown.Close()
     End Sub
 End Class
