@@ -126,8 +126,9 @@ Public Class DBConnection
 
     ''' <summary>
     ''' Success is any nonzero affected-row count, which converts to True, including a negative one.
-    ''' A zero count closes the connection and returns the default False. On success the connection
-    ''' is left open.
+    ''' When the update affects no row, the insert statement, if one is given, runs with the same
+    ''' parameters; else a zero count closes the connection and returns the default False. On
+    ''' success the connection is left open.
     ''' </summary>
     Public Function updateCommand(ByVal sqlUpdateStatment As String, ByVal sqlInsertStatment As String, Optional ByVal sqlParamArray() As SqlParameter = Nothing, Optional ByVal OLEParamArray() As OleDbParameter = Nothing, Optional ByVal connectionString As String = "") As Boolean
         Dim cntr As Integer
@@ -155,6 +156,10 @@ Public Class DBConnection
                 ' 0 gives False.
                 If Sqlcom.ExecuteNonQuery() Then
                     Return True
+                ElseIf sqlInsertStatment <> "" Then
+                    ' The update found no row, so the insert statement adds it with the same values.
+                    Sqlcom.CommandText = sqlInsertStatment
+                    If Sqlcom.ExecuteNonQuery() Then Return True
                 Else
                     SqlConn.Close()
                 End If
@@ -179,6 +184,9 @@ Public Class DBConnection
 
                 If OLECom.ExecuteNonQuery() Then
                     Return True
+                ElseIf sqlInsertStatment <> "" Then
+                    OLECom.CommandText = sqlInsertStatment
+                    If OLECom.ExecuteNonQuery() Then Return True
                 Else
                     OLEConn.Close()
                 End If

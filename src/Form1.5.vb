@@ -65,7 +65,7 @@ Partial Public Class Form1
         TextBox1.Text = CStr(CDbl(DataGrid1.Item(CInt(n), 3).ToString))
         TextBox2.Text = DataGrid1.Item(CInt(n), 2).ToString
         sundayCombo.Text = DataGrid1.Item(CInt(n), 1).ToString
-        yearCombo.Text = Format(DataGrid1.Item(CInt(n), 0).ToString, "yyyy")
+        yearCombo.Text = Format(DataGrid1.Item(CInt(n), 0), "yyyy")
 
     End Sub
 
@@ -140,13 +140,13 @@ Partial Public Class Form1
             End If
         End If
 
-        ' The amount is stored as currency text in the current culture, so 25 is saved as "$25.00"
-        ' under en-US settings.
-        TextBox3.Text = Format(Val(TextBox3.Text), "c")
         If conDateCombo.SelectedIndex < 0 Then
             MsgBox("Please select a date", MsgBoxStyle.Exclamation, "Warning")
             Exit Sub
         End If
+        ' The amount is stored as currency text in the current culture, so 25 is saved as "$25.00"
+        ' under en-US settings.
+        TextBox3.Text = Format(Val(TextBox3.Text), "c")
 
         Dim lbchoice As Integer
         Dim contype As String

@@ -96,6 +96,12 @@ Public Class labels
         TabularReport1.countOfLabels = 1
         If fontCombo.SelectedIndex = 0 Then
             newLabelReport()
+        ElseIf fontCombo.SelectedIndex = 1 Then
+            SetupReport1()
+            PrintPreviewDialog1.ShowDialog()
+        ElseIf fontCombo.SelectedIndex = 2 Then
+            SetupReport2()
+            PrintPreviewDialog1.ShowDialog()
         End If
 
     End Sub
@@ -517,7 +523,7 @@ Public Class labels
 
     Private Sub labels_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
 
-        Dim myRef As New Form1
+        Dim myRef As Form1 = Form1
         myRef.Focus()
     End Sub
     Private Sub SetupReport()

@@ -33,10 +33,10 @@ Module modGeneral
                     ' Three slots, 0 to 2. OleDb binds parameters by position, not by name, so
                     ' this order must match the placeholders: amount, date, ID.
                     ReDim Params(2)
-                    ' Empty or unparseable text makes CDbl or CDate throw, which ends the upgrade
-                    ' in the handler below.
-                    Params(0) = New OleDbParameter("@tmpAmount", CDbl(row.Item("Amount")))
-                    Params(1) = New OleDbParameter("@tmpContributionDate", CDate(row.Item("ContributionDate")))
+                    ' Empty or Null text stays Null. Unparseable text makes CDbl or CDate throw,
+                    ' which ends the upgrade in the handler below.
+                    Params(0) = New OleDbParameter("@tmpAmount", If(row.Item("Amount") & "" = "", DBNull.Value, CObj(CDbl(row.Item("Amount")))))
+                    Params(1) = New OleDbParameter("@tmpContributionDate", If(row.Item("ContributionDate") & "" = "", DBNull.Value, CObj(CDate(row.Item("ContributionDate")))))
                     Params(2) = New OleDbParameter("@ContribID", CInt(row.Item("ContribID")))
                     DBConnection.updateCommand("UPDATE    Contributions SET  tmpAmount = @tmpAmount, tmpContributionDate=@tmpContributionDate ,ContributionDate='',Amount = '' WHERE     (ContribID = @ContribID) ", "", , Params)
                 Next
@@ -52,8 +52,8 @@ Module modGeneral
                 ' retyped originals.
                 For Each row In rsCont.Tables(0).Rows
                     ReDim Params(2)
-                    Params(0) = New OleDbParameter("@Amount", CDbl(row.Item("tmpAmount")))
-                    Params(1) = New OleDbParameter("@ContributionDate", CDate(row.Item("tmpContributionDate")))
+                    Params(0) = New OleDbParameter("@Amount", If(IsDBNull(row.Item("tmpAmount")), DBNull.Value, CObj(CDbl(row.Item("tmpAmount")))))
+                    Params(1) = New OleDbParameter("@ContributionDate", If(IsDBNull(row.Item("tmpContributionDate")), DBNull.Value, CObj(CDate(row.Item("tmpContributionDate")))))
                     Params(2) = New OleDbParameter("@ContribID", CInt(row.Item("ContribID")))
                     DBConnection.updateCommand("UPDATE    Contributions SET  Amount = @Amount, ContributionDate=@ContributionDate ,tmpAmount = 0 WHERE (ContribID = @ContribID)", "", , Params)
                 Next

@@ -104,7 +104,7 @@ Public Class phoneList
         ' Create the query string for selecting data from the
         ' Contributors table.
         Dim selectOrders As String = _
-            "Select FirstName, LastName, Phone FROM Contributors"
+            "Select FirstName, LastName, Phone FROM Contributors where phone is not null"
 
         ' Create commands.
         Dim orderCmd As OleDbCommand
@@ -119,6 +119,7 @@ Public Class phoneList
 
         ' Fill DataTables.
         orderAdapter.Fill(orderData)
+        myConnection.Close()
 
         Return orderData.DefaultView
     End Function 'GetData 

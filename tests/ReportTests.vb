@@ -127,6 +127,18 @@ Public Class ReportTests
         Dim sheet As church.labels = Application.OpenForms.OfType(Of church.labels).Single()
         Click(sheet.Button1)
         Dim report = Shown(Sub() Click(sheet.Button2))
+        ' The 14 and 10 label sheets are laid out in two columns and previewed.
+        For Each sheetSize As Integer In {1, 2}
+            sheet.fontCombo.SelectedIndex = sheetSize
+            Dim labelsShown As DataView = Nothing
+            WithDialogs(Sub() Click(sheet.Button2),
+                        Function(dialog)
+                            If Not TypeOf dialog Is PrintPreviewDialog Then Return DialogResult.None
+                            labelsShown = CType(CType(dialog, PrintPreviewDialog).Document, church.TabularReport).DataView
+                            Return DialogResult.OK
+                        End Function)
+            Assert.Contains("Adams", String.Join(" ", labelsShown.Cast(Of DataRowView).Select(Function(r) r(0).ToString & r(1).ToString)))
+        Next
         sheet.Close()
         Assert.IsType(Of church.CrystalReport1)(report)
         Assert.Equal(4, report.DataSource.Rows.Count)

@@ -28,7 +28,30 @@ Public Class StartTests
         Assert.Equal("2026", row(1))
         Assert.Equal(New Date(2026, 12, 15), row(2))
         Assert.Equal(25.0, row(3))
+        ' An update that finds no row runs the insert statement with the same values.
+        Assert.True(db.updateCommand("update Contributors set LastName = ? where MemberNumber = ?", "insert into Contributors (LastName, MemberNumber) values (?, ?)", Nothing, Parameters("Doe", 9)))
+        Assert.Equal("Doe", db.SelectCommand("Select LastName from Contributors where MemberNumber = 9").Tables(0).Rows(0)(0))
         Assert.Empty(errors)
+    End Sub
+
+    <Fact>
+    Public Sub AStartTypesTheTextColumnsOfAnOldDatabaseWithEmptyValues()
+        Dim messages As New List(Of String)
+        WithDialogs(Sub() StartProgram(Sub()
+                                           Execute("drop table Contributions")
+                                           Execute("create table Contributions (ContribID INTEGER PRIMARY KEY AUTOINCREMENT, MemberNumber INT, [Year] VARCHAR(50), SundayID VARCHAR(50), ContributionDate VARCHAR(50), Amount VARCHAR(50), ContributionType VARCHAR(125), CheckNumOther VARCHAR(50))")
+                                           Execute("insert into Contributions (MemberNumber, ContributionDate, Amount) values (1, '12/15/2026', '$25.00')")
+                                           Execute("insert into Contributions (MemberNumber, ContributionDate, Amount) values (1, '12/15/2026', '')")
+                                       End Sub),
+                    Function(dialog)
+                        messages.Add(dialog.Text)
+                        Return DialogResult.OK
+                    End Function)
+        Assert.Empty(messages)
+        Dim rows As DataTable = Sql("Select ContributionDate, Amount from Contributions Order By ContribID")
+        Assert.Equal(New Date(2026, 12, 15), rows.Rows(0)(0))
+        Assert.Equal(25.0, rows.Rows(0)(1))
+        Assert.Equal(DBNull.Value, rows.Rows(1)(1))
     End Sub
 
     <Fact>
