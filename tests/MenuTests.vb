@@ -85,6 +85,8 @@ Public Class MenuTests
     <Fact>
     Public Sub PrintScreenAndTheOrderFormPrint()
         Dim main As church.Form1 = StartProgram()
+        ' The tests' many windows cascade the main form off the screen, which Mono's CopyFromScreen refuses.
+        main.Location = Point.Empty
         Assert.True(Printed(Sub() Click(main.MenuItem2)))
         Dim picture As Bitmap = GetType(church.Form1).GetField("m_PrintBitmap", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
         Dim colours As New HashSet(Of Integer)
