@@ -221,9 +221,7 @@ Public Class AccountData
         Return _path & "\" & name
     End Function
     Private Function FileExist(ByVal name As String) As Boolean
-        Dim result As Boolean
-        result = IO.File.Exists(name)
-        Return result
+        Return IO.File.Exists(name)
     End Function
     Private Function CreateTransaction(ByVal fields() As String) As Transaction
         Dim _number As String = Trim(fields(0))

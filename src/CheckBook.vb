@@ -1,5 +1,4 @@
 Imports church.Transaction
-Imports church.Account
 
 Public Class CheckBook
     Inherits System.Windows.Forms.Form
@@ -106,7 +105,6 @@ Public Class CheckBook
         'If its larger, it stores that number.
         'The next number is one more than the biggest number found.
 
-        Dim strNext As String
         Dim biggestNumber As Double
         ' Only numeric numbers count, so "ATM", "Debit" and blank entries are skipped. With no
         ' numeric number, or only values of zero or below, the result is "00001".
@@ -123,8 +121,7 @@ Public Class CheckBook
 
         ' "0000#" pads to at least five digits and rounds any fraction, e.g. a highest number of
         ' 1042 gives "01043".
-        strNext = Format(biggestNumber, "0000#")
-        Return strNext
+        Return Format(biggestNumber, "0000#")
 
     End Function
     Private Sub btnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWithdrawalEnter.Click, btnDepositEnter.Click

@@ -58,47 +58,45 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
-        Dim n As Long
+        Dim n As Integer
 
         n = DataGrid1.CurrentCell.RowNumber
 
-        TextBox1.Text = CStr(CDbl(DataGrid1.Item(CInt(n), 3).ToString))
-        TextBox2.Text = DataGrid1.Item(CInt(n), 2).ToString
-        sundayCombo.Text = DataGrid1.Item(CInt(n), 1).ToString
-        yearCombo.Text = Format(DataGrid1.Item(CInt(n), 0), "yyyy")
+        TextBox1.Text = CStr(CDbl(DataGrid1.Item(n, 3).ToString))
+        TextBox2.Text = DataGrid1.Item(n, 2).ToString
+        sundayCombo.Text = DataGrid1.Item(n, 1).ToString
+        yearCombo.Text = Format(DataGrid1.Item(n, 0), "yyyy")
 
     End Sub
 
     Private Sub DataGrid2_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid2.CurrentCellChanged
-        Dim n As Long
+        Dim n As Integer
 
 
         n = DataGrid2.CurrentCell.RowNumber
 
         ' Column 3 holds the amount, 2 the cheque or other note, 1 the type and 0 the date. CDbl
         ' turns the stored amount back into a plain number for editing.
-        TextBox3.Text = CStr(CDbl(DataGrid2.Item(CInt(n), 3).ToString))
-        txtchkother.Text = DataGrid2.Item(CInt(n), 2).ToString
-        otherCombo.Text = DataGrid2.Item(CInt(n), 1).ToString
+        TextBox3.Text = CStr(CDbl(DataGrid2.Item(n, 3).ToString))
+        txtchkother.Text = DataGrid2.Item(n, 2).ToString
+        otherCombo.Text = DataGrid2.Item(n, 1).ToString
         ' conDateCombo only ever holds one item, the date of the current entry.
         If conDateCombo.Items.Count > 0 Then
 
             conDateCombo.Items.RemoveAt(0)
 
         End If
-        conDateCombo.Items.Add(DataGrid2.Item(CInt(n), 0).ToString)
+        conDateCombo.Items.Add(DataGrid2.Item(n, 0).ToString)
         conDateCombo.SelectedIndex = 0
 
         ' Row n of the grid lines up with item n of TemporaryListbox, which holds the ContribID.
         ' Selecting it marks the next save as an edit of this record.
-        TemporaryListbox.SelectedIndex = CInt(n)
+        TemporaryListbox.SelectedIndex = n
 
     End Sub
 
 
     Private Sub btnUpdateOtherContributions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdateOtherContributions.Click, Button6.Click
-
-        Dim addnewMemblistItem As Integer
 
         If Not IsNumeric(TextBox3.Text) Then
             MsgBox("Please enter amount as numeric", MsgBoxStyle.Exclamation, "Warning")
@@ -133,9 +131,9 @@ Partial Public Class Form1
         End If
 
         If Val(TextBox3.Text) = 0 Then
-            Dim result As DialogResult
-            result = CType(MsgBox("You have Entered an Amount: $ 0" + vbCrLf + "Do you wish to continue?", MsgBoxStyle.YesNo, "Warning"), DialogResult)
-            If result = DialogResult.No Then
+            Dim result As MsgBoxResult
+            result = MsgBox("You have Entered an Amount: $ 0" + vbCrLf + "Do you wish to continue?", MsgBoxStyle.YesNo, "Warning")
+            If result = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
@@ -196,8 +194,6 @@ Partial Public Class Form1
         ' there before saving.
         m_dbConn.updateCommand("insert into Contributions (MemberNumber, [Year], ContributionDate, Amount, ContributionType, CheckNumOther) Values (" _
         & conlist1.SelectedItem.ToString & ", @Year, @ContributionDate, @Amount, @ContributionType, @CheckNumOther)", "", Nothing, insertParams, "")
-
-        addnewMemblistItem = membersList.SelectedIndex
 
         ' All grids and the quarterly totals are refilled so they show the replaced or new row.
         filldatagrid2()

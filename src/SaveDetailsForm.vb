@@ -14,15 +14,13 @@ Public Class SaveDetailsForm
 
     Private Sub SaveDetailsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
-        Dim x As String
         monthCombo.Items.Add("January") : monthCombo.Items.Add("February") : monthCombo.Items.Add("March")
         monthCombo.Items.Add("April") : monthCombo.Items.Add("May") : monthCombo.Items.Add("June")
         monthCombo.Items.Add("July") : monthCombo.Items.Add("August") : monthCombo.Items.Add("September")
         monthCombo.Items.Add("October") : monthCombo.Items.Add("November") : monthCombo.Items.Add("December")
         ' Mode is compared upper-cased, so callers may pass "save", "Open" or "PRINT"; any other
         ' value leaves the designer defaults.
-        x = UCase(Mode)
-        Select Case x
+        Select Case UCase(Mode)
             Case "SAVE"
                 ' In save mode the month defaults to CurrMonth when no report month is set; open
                 ' mode leaves it unselected.
@@ -57,9 +55,7 @@ Public Class SaveDetailsForm
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim x As String
-        x = UCase(Mode)
-        Select Case x
+        Select Case UCase(Mode)
             Case "SAVE"
                 saveit()
                 ' The chosen month and year become current even when saveit returned without
@@ -89,9 +85,6 @@ Public Class SaveDetailsForm
         Dim reply As MsgBoxResult
         Dim income As Double
         Dim expense As Double
-        Dim delim As String
-        Dim delim1 As String
-        Dim count3 As Integer
         'Saving of data to database
 
         'Counting  if there is any record for selected month
@@ -133,7 +126,6 @@ Public Class SaveDetailsForm
             income = 0
             While sdr.Read
                 income = income + Val(sdr.GetValue(0).ToString)
-                count3 = count3 + Val(sdr.GetValue(0).ToString)
             End While
             sdr.Close()
             ' Parameters are not cleared, so the year parameter from the income query is reused
@@ -147,7 +139,6 @@ Public Class SaveDetailsForm
             sdr.Close()
 
 
-            delim1 = "' , '"
             ' Ending balance is PrevBalance plus income minus expense: 500 in, 200 out, previous
             ' 100 gives 400.
             income = income + PrevBalance
@@ -194,8 +185,6 @@ Public Class SaveDetailsForm
                 expense = expense - Val(sdr.GetValue(0).ToString)
             End While
             sdr.Close()
-
-            delim = "' , '"
 
             'Save begin and ending balance data in database for selected month
             expense = expense + Val(PrevBalance)

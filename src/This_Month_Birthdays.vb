@@ -24,10 +24,6 @@ Public Class This_Month_Birthdays
         Dim current_month As String
         ' Month number plus a slash, so in March this is "3/".
         current_month = DateTime.Today.Month.ToString & "/"
-        Dim current_day As String
-        current_day = DateTime.Today.Day.ToString
-        Dim current_year As String
-        current_year = DateTime.Today.Year.ToString
 
         'Query to get firstname, lastname and birthdate
         Dim cnString = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\talvetra.mdb")
@@ -36,7 +32,6 @@ Public Class This_Month_Birthdays
         cnString.Open()
         Dim myReader As OleDbDataReader = cmd.ExecuteReader()
         Dim myTable1 As DataTable = New DataTable
-        Dim I As Integer = 0
         myTable1.Columns.Add("First Name")
         myTable1.Columns.Add("Last Name")
         myTable1.Columns.Add("Birthday")
@@ -94,15 +89,6 @@ Public Class This_Month_Birthdays
     Private Function GetData() As DataView
         Dim current_month As String
         current_month = DateTime.Today.Month.ToString & "/"
-        Dim current_day As String
-        current_day = DateTime.Today.Day.ToString
-        Dim current_year As String
-        current_year = DateTime.Today.Year.ToString
-
-        Dim f1 As New Form1
-
-        Dim yearend As String
-        yearend = f1.yearEnd
 
         'Query to get firstname, lastname and birthdate
         Dim cnString = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source= " & Environment.CurrentDirectory & "\talvetra.mdb")
@@ -111,7 +97,6 @@ Public Class This_Month_Birthdays
         cnString.Open()
         Dim myReader As OleDbDataReader = cmd.ExecuteReader()
         Dim myTable1 As DataTable = New DataTable
-        Dim I As Integer = 0
         ' These names are the ones the ColumnInformation entries in SetupReport use, unlike the
         ' spaced display names in the grid's table.
         myTable1.Columns.Add("FirstName")

@@ -153,7 +153,7 @@ Public MustInherit Class Transaction
     Public Overrides Function ToString() As String
         Dim msg As String
         msg = Left(Trim(Number), 6).PadRight(6)
-        msg = msg & CStr(Trim(TransactionDate)).PadRight(12)
+        msg = msg & Trim(TransactionDate).PadRight(12)
         msg = msg & Left(Trim(Payee), 24).PadRight(24)
         msg = msg & Trim(StatusCode).PadLeft(2)
         'deposit or withdrawal

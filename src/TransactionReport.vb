@@ -334,12 +334,10 @@ Public NotInheritable Class TransactionReport
 
     Public Sub PrintPreview( _
     ByVal dlg As PrintPreviewDialog)
-        Dim pre As PrintPreviewDialog = dlg
-        pre.Document = printDoc
-        pre.WindowState = FormWindowState.Maximized
+        dlg.Document = printDoc
+        dlg.WindowState = FormWindowState.Maximized
         ' A zoom of 1 shows the preview at 100 percent.
-        pre.PrintPreviewControl.Zoom = 1
-        pre.ShowDialog()
-        pre = Nothing
+        dlg.PrintPreviewControl.Zoom = 1
+        dlg.ShowDialog()
     End Sub
 End Class

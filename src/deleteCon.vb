@@ -113,7 +113,6 @@ Public Class deleteCon
         Else
             Dim strConnection As OleDb.OleDbConnection
             Dim strSelectMon As OleDb.OleDbCommand
-            Dim textData As String
             Dim dateString As String
             Dim weekString As String
             Dim selected As String = ListBox1.SelectedItem.ToString
@@ -133,7 +132,6 @@ Public Class deleteCon
             If a3 > 0 Then
                 weekString = Mid(selected, 1, a3 - 1)
                 selected = Mid(selected, a3 + 6)
-                textData = (selected)
             End If
 
 
@@ -141,9 +139,9 @@ Public Class deleteCon
             ' This removes every weekly row for this member, year and SundayID, not only the
             ' selected line.
             strSelectMon = New OleDb.OleDbCommand("delete from Contributions where memberNumber = ? And ContributionType = 'weekly' And [Year] = ? And SundayID = ?", strConnection)
-            strSelectMon.Parameters.AddWithValue("@memberNumber", CObj(userString))
-            strSelectMon.Parameters.AddWithValue("@Year", CObj(yearString))
-            strSelectMon.Parameters.AddWithValue("@SundayID", CObj(weekString))
+            strSelectMon.Parameters.AddWithValue("@memberNumber", userString)
+            strSelectMon.Parameters.AddWithValue("@Year", yearString)
+            strSelectMon.Parameters.AddWithValue("@SundayID", weekString)
 
             Dim reader As OleDb.OleDbDataReader
 
@@ -166,7 +164,6 @@ Public Class deleteCon
         If ListBox2.SelectedIndex < 0 Then
             MsgBox("Please make a selection to delete", MsgBoxStyle.Exclamation, "Error")
         Else
-            Dim textData As String
             Dim dateString, contribIDstring, contributionTypeString As String
             Dim selected As String = ListBox2.SelectedItem.ToString
             Dim a3 As Integer
@@ -190,7 +187,6 @@ Public Class deleteCon
             If a3 > 0 Then
                 contributionTypeString = Mid(selected, 1, a3 - 1)
                 selected = Mid(selected, a3 + 6)
-                textData = (selected)
             End If
 
             'Parameters

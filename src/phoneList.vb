@@ -17,7 +17,6 @@ Public Class phoneList
         mycon.Open()
         Dim oRd As OleDbDataReader = mycom.ExecuteReader()
         Dim mytable As New DataTable
-        Dim counter As Integer = 0
         mytable.Columns.Add("First Name")
         mytable.Columns.Add("Last Name")
         mytable.Columns.Add("Phone Number")
