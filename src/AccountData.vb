@@ -227,32 +227,32 @@ Public Class AccountData
         Dim _number As String = Trim(fields(0))
         ' The short date is written and read back using the current culture, so the file must be
         ' read under the culture it was written in.
-        Dim date0 As Date = Trim(fields(1))
+        Dim transDate As Date = Trim(fields(1))
         Dim _payee As String = Trim(fields(2))
         ' A line with fewer than seven fields throws IndexOutOfRangeException here.
         Dim _memo As String = Trim(fields(6))
         Dim amount As Double
-        Dim _INumber As String = Trim(fields(3))
+        Dim _statusCode As String = Trim(fields(3))
         Dim status As Transaction.EnumStatus
         ' An empty status also matches here. Any code other than C, R or V leaves status at its
         ' default zero value.
-        If _INumber = Nothing Then
+        If _statusCode = Nothing Then
             status = Transaction.EnumStatus.UnReconciled
-        ElseIf _INumber = "C" Then
+        ElseIf _statusCode = "C" Then
             status = Transaction.EnumStatus.Cleared
-        ElseIf _INumber = "R" Then
+        ElseIf _statusCode = "R" Then
             status = Transaction.EnumStatus.Reconciled
-        ElseIf _INumber = "V" Then
+        ElseIf _statusCode = "V" Then
             status = Transaction.EnumStatus.Void
         End If
         If Trim(fields(4)) <> "" Then   ' if string in field 4 is empty create deposit
             ' Val reads the leading number with "." as the decimal point and returns 0 if there is
             ' no number.
             amount = Val(fields(4))
-            Return New Withdrawal(_payee, date0, amount, _memo, _number, status)
+            Return New Withdrawal(_payee, transDate, amount, _memo, _number, status)
         Else
             amount = Val(fields(5))
-            Return New Deposit(_payee, date0, amount, _memo, _number, status)
+            Return New Deposit(_payee, transDate, amount, _memo, _number, status)
         End If
     End Function
 End Class

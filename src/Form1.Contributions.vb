@@ -89,9 +89,9 @@ Partial Public Class Form1
         conDateCombo.Items.Add(DataGrid2.Item(n, 0).ToString)
         conDateCombo.SelectedIndex = 0
 
-        ' Row n of the grid lines up with item n of TemporaryListbox, which holds the ContribID.
+        ' Row n of the grid lines up with item n of contribIDList, which holds the ContribID.
         ' Selecting it marks the next save as an edit of this record.
-        TemporaryListbox.SelectedIndex = n
+        contribIDList.SelectedIndex = n
 
     End Sub
 
@@ -176,9 +176,9 @@ Partial Public Class Form1
 
         ' An edit is a delete followed by an insert. The old row is gone before the insert runs,
         ' so the edited entry never keeps its original ContribID row.
-        If TemporaryListbox.SelectedIndex <> -1 Then 'we are doing an update, first we delete, then add the new record
+        If contribIDList.SelectedIndex <> -1 Then 'we are doing an update, first we delete, then add the new record
             Dim Params(0) As OleDbParameter
-            Params(0) = New OleDbParameter("@ContribID", CInt(TemporaryListbox.SelectedItem.ToString)) 'this is the ID of the record we are updating
+            Params(0) = New OleDbParameter("@ContribID", CInt(contribIDList.SelectedItem.ToString)) 'this is the ID of the record we are updating
             m_dbConn.updateCommand("delete from Contributions where ContribID = @ContribID", "", Nothing, Params, "")
         End If
         'insert into the contributions database
@@ -190,10 +190,10 @@ Partial Public Class Form1
         insertParams(2) = New OleDbParameter("@Amount", TextBox3.Text)
         insertParams(3) = New OleDbParameter("@ContributionType", contype)
         insertParams(4) = New OleDbParameter("@CheckNumOther", txtchkother.Text)
-        ' The member number comes from conlist1's selected item, so a member must be selected
-        ' there before saving.
+        ' The member number comes from memberNumberList's selected item, so a member must be
+        ' selected there before saving.
         m_dbConn.updateCommand("insert into Contributions (MemberNumber, [Year], ContributionDate, Amount, ContributionType, CheckNumOther) Values (" _
-        & conlist1.SelectedItem.ToString & ", @Year, @ContributionDate, @Amount, @ContributionType, @CheckNumOther)", "", Nothing, insertParams, "")
+        & memberNumberList.SelectedItem.ToString & ", @Year, @ContributionDate, @Amount, @ContributionType, @CheckNumOther)", "", Nothing, insertParams, "")
 
         ' All grids and the quarterly totals are refilled so they show the replaced or new row.
         filldatagrid2()

@@ -5,7 +5,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-    Private TemporaryListbox As ListBox
+    Private contribIDList As ListBox
 
 #Region " Windows Form Designer generated code "
 
@@ -16,8 +16,8 @@ Partial Public Class Form1
         InitializeComponent()
 
         'The hidden lists: member numbers beside membersList, ContribIDs beside DataGrid2.
-        conlist1 = New ListBox
-        TemporaryListbox = New ListBox
+        memberNumberList = New ListBox
+        contribIDList = New ListBox
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -56,7 +56,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Const cPrntScrn As Short = &H2CS
     Private Const KF_ALTDOWN As Short = &H2000S
-    Dim conlist1 As System.Windows.Forms.ListBox
+    Dim memberNumberList As System.Windows.Forms.ListBox
     'Accessing windows api commands
     Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal iFlags As Integer, ByVal iExtraInfo As Integer)
     ''' <summary>
@@ -392,20 +392,20 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Fills conList and membersList with every contributor as "LastName, FirstName", and conlist1
-    ''' with their member numbers in the same order.
+    ''' Fills conList and membersList with every contributor as "LastName, FirstName", and
+    ''' memberNumberList with their member numbers in the same order.
     ''' </summary>
     Public Sub fillCombo()
         Dim row As DataRow
         Dim name As String
         conList.Items.Clear()
         membersList.Items.Clear()
-        conlist1.Items.Clear()
+        memberNumberList.Items.Clear()
         For Each row In m_dbConn.SelectCommand("Select MemberNumber, LastName, FirstName from Contributors Order By LastName, FirstName, MemberNumber").Tables(0).Rows
             name = row("LastName").ToString & ", " & row("FirstName").ToString
             conList.Items.Add(name)
             membersList.Items.Add(name)
-            conlist1.Items.Add(row("MemberNumber").ToString)
+            memberNumberList.Items.Add(row("MemberNumber").ToString)
         Next
     End Sub
 
@@ -460,7 +460,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Shows the contributor chosen in conList; the member numbers in conlist1 stand in the same order.
+    ''' Shows the contributor chosen in conList; the member numbers in memberNumberList stand in the
+    ''' same order.
     ''' </summary>
     Private Sub showContributor()
         Dim i As Integer
@@ -468,7 +469,7 @@ Partial Public Class Form1
         Dim rows As DataRowCollection
         clearContributor()
         If conList.SelectedIndex < 0 Then Exit Sub
-        rows = m_dbConn.SelectCommand("Select MemberNumber, " & contributorColumns & " from Contributors where MemberNumber = ?", Nothing, parameters(CInt(conlist1.Items(conList.SelectedIndex)))).Tables(0).Rows
+        rows = m_dbConn.SelectCommand("Select MemberNumber, " & contributorColumns & " from Contributors where MemberNumber = ?", Nothing, parameters(CInt(memberNumberList.Items(conList.SelectedIndex)))).Tables(0).Rows
         If rows.Count = 0 Then Exit Sub
         memberNoTxtBox.Text = rows(0)("MemberNumber").ToString
         memberNumberShared = CInt(memberNoTxtBox.Text)
@@ -503,7 +504,7 @@ Partial Public Class Form1
 
     Private Sub selectMember(ByVal memberNumber As String)
         fillCombo()
-        conList.SelectedIndex = conlist1.Items.IndexOf(memberNumber)
+        conList.SelectedIndex = memberNumberList.Items.IndexOf(memberNumber)
     End Sub
 
     Private Sub buttonNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonNew.Click
@@ -623,11 +624,11 @@ Partial Public Class Form1
     '*** Contributions tab ***
 
     Private Sub membersList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles membersList.SelectedIndexChanged, yearCombo.SelectedIndexChanged
-        conlist1.SelectedIndex = membersList.SelectedIndex
+        memberNumberList.SelectedIndex = membersList.SelectedIndex
         If membersList.SelectedIndex < 0 Then
             userString = ""
         Else
-            userString = conlist1.SelectedItem.ToString
+            userString = memberNumberList.SelectedItem.ToString
         End If
         nameString = membersList.Text
         yearString = yearCombo.Text
@@ -649,16 +650,16 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' TemporaryListbox gets the ContribID of each row, with none selected, so the next save of an
+    ''' contribIDList gets the ContribID of each row, with none selected, so the next save of an
     ''' other contribution is a new one until a row is clicked.
     ''' </summary>
     Public Sub filldatagrid2()
         Dim table As DataTable = contributions("Select ContributionDate, ContributionType, CheckNumOther, Amount, ContribID from Contributions where MemberNumber = ? And [Year] = ? And ContributionType <> 'weekly' Order By ContributionDate")
         Dim row As DataRow
         DataGrid2.DataSource = table
-        TemporaryListbox.Items.Clear()
+        contribIDList.Items.Clear()
         For Each row In table.Rows
-            TemporaryListbox.Items.Add(row("ContribID").ToString)
+            contribIDList.Items.Add(row("ContribID").ToString)
         Next
     End Sub
 
@@ -694,7 +695,7 @@ Partial Public Class Form1
             MsgBox("Please enter amount as numeric, without the $ sign or a comma", MsgBoxStyle.Exclamation, "Warning")
             Exit Sub
         End If
-        If conlist1.SelectedIndex < 0 Or sundayCombo.SelectedIndex < 0 Or yearCombo.SelectedIndex < 0 Then
+        If memberNumberList.SelectedIndex < 0 Or sundayCombo.SelectedIndex < 0 Or yearCombo.SelectedIndex < 0 Then
             MsgBox("Please select a member, a Sunday and a year", MsgBoxStyle.Exclamation, "Warning")
             Exit Sub
         End If

@@ -116,22 +116,22 @@ Public Class deleteCon
             Dim dateString As String
             Dim weekString As String
             Dim selected As String = ListBox1.SelectedItem.ToString
-            ' InStr is 1-based, and the separator is 5 characters long. For "d  -  3  -  $20", a3
-            ' is 2, dateString is "d", and the rest is "3  -  $20".
-            Dim a3 As Integer = InStr(selected, "  -  ")
+            ' InStr is 1-based, and the separator is 5 characters long. For "d  -  3  -  $20",
+            ' separatorAt is 2, dateString is "d", and the rest is "3  -  $20".
+            Dim separatorAt As Integer = InStr(selected, "  -  ")
 
-            If a3 > 0 Then
-                dateString = Mid(selected, 1, a3 - 1)
-                selected = Mid(selected, a3 + 5)
+            If separatorAt > 0 Then
+                dateString = Mid(selected, 1, separatorAt - 1)
+                selected = Mid(selected, separatorAt + 5)
             End If
 
             ' Searching for "  -  $" stops the week at the amount marker. For "3  -  $20", this
             ' gives weekString "3".
-            a3 = InStr(selected, "  -  $")
+            separatorAt = InStr(selected, "  -  $")
 
-            If a3 > 0 Then
-                weekString = Mid(selected, 1, a3 - 1)
-                selected = Mid(selected, a3 + 6)
+            If separatorAt > 0 Then
+                weekString = Mid(selected, 1, separatorAt - 1)
+                selected = Mid(selected, separatorAt + 6)
             End If
 
 
@@ -166,27 +166,27 @@ Public Class deleteCon
         Else
             Dim dateString, contribIDstring, contributionTypeString As String
             Dim selected As String = ListBox2.SelectedItem.ToString
-            Dim a3 As Integer
+            Dim separatorAt As Integer
 
-            a3 = InStr(selected, "  -  ")
+            separatorAt = InStr(selected, "  -  ")
 
-            If a3 > 0 Then
-                contribIDstring = Mid(selected, 1, a3 - 1)
-                selected = Mid(selected, a3 + 5)
+            If separatorAt > 0 Then
+                contribIDstring = Mid(selected, 1, separatorAt - 1)
+                selected = Mid(selected, separatorAt + 5)
             End If
 
-            a3 = InStr(selected, "  -  ")
+            separatorAt = InStr(selected, "  -  ")
 
-            If a3 > 0 Then
-                dateString = Mid(selected, 1, a3 - 1)
-                selected = Mid(selected, a3 + 5)
+            If separatorAt > 0 Then
+                dateString = Mid(selected, 1, separatorAt - 1)
+                selected = Mid(selected, separatorAt + 5)
             End If
 
-            a3 = InStr(selected, "  -  $")
+            separatorAt = InStr(selected, "  -  $")
 
-            If a3 > 0 Then
-                contributionTypeString = Mid(selected, 1, a3 - 1)
-                selected = Mid(selected, a3 + 6)
+            If separatorAt > 0 Then
+                contributionTypeString = Mid(selected, 1, separatorAt - 1)
+                selected = Mid(selected, separatorAt + 6)
             End If
 
             'Parameters
