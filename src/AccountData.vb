@@ -224,15 +224,15 @@ Public Class AccountData
         Return IO.File.Exists(name)
     End Function
     Private Function CreateTransaction(ByVal fields() As String) As Transaction
-        Dim _number As String = Trim(fields(0))
+        Dim _number As String = Trim(fields(AccountData.Fields.number))
         ' The short date is written and read back using the current culture, so the file must be
         ' read under the culture it was written in.
-        Dim transDate As Date = Trim(fields(1))
-        Dim _payee As String = Trim(fields(2))
+        Dim transDate As Date = Trim(fields(AccountData.Fields.transactionDate))
+        Dim _payee As String = Trim(fields(AccountData.Fields.payee))
         ' A line with fewer than seven fields throws IndexOutOfRangeException here.
-        Dim _memo As String = Trim(fields(6))
+        Dim _memo As String = Trim(fields(AccountData.Fields.memo))
         Dim amount As Double
-        Dim _statusCode As String = Trim(fields(3))
+        Dim _statusCode As String = Trim(fields(AccountData.Fields.status))
         Dim status As Transaction.EnumStatus
         ' An empty status also matches here. Any code other than C, R or V leaves status at its
         ' default zero value.
@@ -245,13 +245,13 @@ Public Class AccountData
         ElseIf _statusCode = "V" Then
             status = Transaction.EnumStatus.Void
         End If
-        If Trim(fields(4)) <> "" Then   ' if string in field 4 is empty create deposit
+        If Trim(fields(AccountData.Fields.payment)) <> "" Then   ' if the payment field is empty create deposit
             ' Val reads the leading number with "." as the decimal point and returns 0 if there is
             ' no number.
-            amount = Val(fields(4))
+            amount = Val(fields(AccountData.Fields.payment))
             Return New Withdrawal(_payee, transDate, amount, _memo, _number, status)
         Else
-            amount = Val(fields(5))
+            amount = Val(fields(AccountData.Fields.deposit))
             Return New Deposit(_payee, transDate, amount, _memo, _number, status)
         End If
     End Function
