@@ -131,7 +131,6 @@ Public Class deleteCon
 
             If separatorAt > 0 Then
                 weekString = Mid(selected, 1, separatorAt - 1)
-                selected = Mid(selected, separatorAt + 6)
             End If
 
 
@@ -186,7 +185,6 @@ Public Class deleteCon
 
             If separatorAt > 0 Then
                 contributionTypeString = Mid(selected, 1, separatorAt - 1)
-                selected = Mid(selected, separatorAt + 6)
             End If
 
             'Parameters
